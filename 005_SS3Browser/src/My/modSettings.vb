@@ -1,0 +1,63 @@
+Option Strict On
+Option Explicit On
+
+Namespace My
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "9.0.0.0"),  _
+     Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Partial Friend NotInheritable Class MySettings
+        Inherits Global.System.Configuration.ApplicationSettingsBase
+        
+        ''' <summary>
+        ''' A single instance, wrapped by Synchronized so that threads reading or writing settings
+        ''' are serialized.
+        ''' </summary>
+        Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings), MySettings)
+        
+        Private Shared addedHandler As Boolean
+        
+        Private Shared addedHandlerLockObject As New Object
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Private Shared Sub AutoSaveSettings(ByVal sender As Global.System.Object, ByVal e As Global.System.EventArgs)
+            ' Settings are written only when the project enables saving on exit.
+            If My.Application.SaveMySettingsOnExit Then
+                My.Settings.Save()
+            End If
+        End Sub
+        
+        Public Shared ReadOnly Property [Default]() As MySettings
+            Get
+                ' The outer test skips the lock once the handler is attached. The inner test stops
+                ' a thread that waited on the lock from attaching it a second time, which would
+                ' save twice on shutdown.
+                If Not addedHandler Then
+                    SyncLock addedHandlerLockObject
+                        If Not addedHandler Then
+                            AddHandler My.Application.Shutdown, AddressOf AutoSaveSettings
+                            addedHandler = True
+                        End If
+                    End SyncLock
+                End If
+                Return defaultInstance
+            End Get
+        End Property
+    End Class
+End Namespace
+
+Namespace My
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As My.MySettings
+            Get
+                ' My.Settings always hands back the same shared instance.
+                Return My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace
