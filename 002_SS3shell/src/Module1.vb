@@ -24,6 +24,21 @@ Module Module1
     Dim sLastUpdate As String
 
     Public MyShell As ShellSettings
+
+    Public Sub Main()
+        ' Updates are fetched before the programs start; a failed update still starts them.
+        Try
+            If GetSettings() AndAlso MyShell.bUpdate Then
+                If TestForUpdates() = UpdateTestResponse.UpdateAvailable Then
+                    My.Computer.Network.DownloadFile(MyShell.sUpdateURL, MyShell.sUpdatePath, "", "", False, 100000, True)
+                    My.Computer.Network.DownloadFile(MyShell.sBlackURL, MyShell.sBlackPath, "", "", False, 100000, True)
+                    IncUpdateLog()
+                End If
+            End If
+        Catch ex As Exception
+        End Try
+        StartApps()
+    End Sub
     ''' <summary>
     ''' Returns the parent of the per-user data folder, then deletes every occurrence of sRemove
     ''' from it.

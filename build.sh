@@ -1,0 +1,9 @@
+#!/usr/bin/env bash
+# Builds every part of the suite with its stand-ins, then runs the tests (under Xvfb when there is no DISPLAY).
+set -eu
+cd "$(dirname "$0")"
+dotnet build tests/Tests.vbproj -nologo -v q
+export MONO_IOMAP=all
+runner=$(ls ~/.nuget/packages/nunit.consolerunner/3.22.0/tools/nunit3-console.exe)
+if [ -z "${DISPLAY:-}" ]; then x=xvfb-run\ -a; else x=; fi
+$x mono "$runner" tests/bin/Debug/net48/Tests.dll --inprocess
