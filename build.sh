@@ -6,4 +6,7 @@ dotnet build tests/Tests.vbproj -nologo -v q
 export MONO_IOMAP=all
 runner=$(ls ~/.nuget/packages/nunit.consolerunner/3.22.0/tools/nunit3-console.exe)
 if [ -z "${DISPLAY:-}" ]; then x=xvfb-run\ -a; else x=; fi
+rm -f TestResult.xml
 $x mono "$runner" tests/bin/Debug/net48/Tests.dll --inprocess
+# A crash of the runtime can end the run without a failing exit code: the results must say Passed.
+grep -q '<test-run [^>]*result="Passed"' TestResult.xml

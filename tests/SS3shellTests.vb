@@ -30,25 +30,23 @@ Public Class SS3shellTests
         Dim oListener As New Net.HttpListener
         oListener.Prefixes.Add("http://*:" & nPort & "/")
         oListener.Start()
-        Dim t As New Threading.Thread(
-            Sub()
-                While oListener.IsListening
-                    Try
-                        Dim c As Net.HttpListenerContext = oListener.GetContext()
-                        Dim sKey As String = c.Request.Url.AbsolutePath.TrimStart("/"c)
-                        If oPages.ContainsKey(sKey) Then
-                            Dim b As Byte() = Text.Encoding.UTF8.GetBytes(oPages(sKey))
-                            c.Response.OutputStream.Write(b, 0, b.Length)
-                        Else
-                            c.Response.StatusCode = 404
-                        End If
-                        c.Response.Close()
-                    Catch ex As Exception
-                    End Try
-                End While
-            End Sub)
-        t.IsBackground = True
-        t.Start()
+        Dim oAnswer As AsyncCallback = Nothing
+        oAnswer = Sub(ar As IAsyncResult)
+                      Try
+                          Dim c As Net.HttpListenerContext = oListener.EndGetContext(ar)
+                          oListener.BeginGetContext(oAnswer, Nothing)
+                          Dim sKey As String = c.Request.Url.AbsolutePath.TrimStart("/"c)
+                          If oPages.ContainsKey(sKey) Then
+                              Dim b As Byte() = Text.Encoding.UTF8.GetBytes(oPages(sKey))
+                              c.Response.OutputStream.Write(b, 0, b.Length)
+                          Else
+                              c.Response.StatusCode = 404
+                          End If
+                          c.Response.Close()
+                      Catch ex As Exception
+                      End Try
+                  End Sub
+        oListener.BeginGetContext(oAnswer, Nothing)
         sBaseURL = "http://www.shellhost.example:" & nPort & "/"
         Return oListener
     End Function
