@@ -261,10 +261,10 @@ Public Class Form1
 
                 Try
                     Dim myrv As Integer
-                    ' The window is found by its title alone, and a Nothing class name matches any
-                    ' class. The title is fixed, so it must match the program at sApplicationPath
-                    ' or every tick will relaunch it.
-                    Dim hwndthis As IntPtr = FindWindow(Nothing, "Simple Surf")
+                    ' The window is found by its title alone, and an empty class name matches any
+                    ' class (Mono cannot pass Nothing ByRef here). The title is fixed, so it must
+                    ' match the program at sApplicationPath or every tick will relaunch it.
+                    Dim hwndthis As IntPtr = FindWindow("", "Simple Surf")
                     If hwndthis <> 0 Then
                         ' With SMTO_ABORTIFHUNG this returns 0 at once if the window is hung, or
                         ' after 1000 ms if it does not answer WM_NULL.

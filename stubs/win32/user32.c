@@ -1,0 +1,94 @@
+/* Stand-in for the Windows user32.dll calls the suite declares (FindWindow, SendMessageTimeoutA,
+   GetWindowThreadProcessId, ExitWindowsEx), built as libuser32.so for Mono on X11.
+   Windows are X11 top-level windows found by their title (WM_NAME); a window's owner comes from
+   the X-Resource extension. ExitWindowsEx cannot log off, power off or reboot this machine: it
+   writes one line to standard error saying what it was asked for and returns success. */
+#include <stdio.h>
+#include <string.h>
+#include <X11/Xlib.h>
+#include <X11/extensions/XRes.h>
+
+static int ignore_errors(Display *d, XErrorEvent *e) { return 0; }
+
+static Display *open_display(void)
+{
+    XSetErrorHandler(ignore_errors);
+    return XOpenDisplay(NULL);
+}
+
+/* Mono may hand the title over as UTF-16 (CharSet.Auto): read either form as plain text. */
+static void title_text(const char *in, char *out, size_t size)
+{
+    size_t i = 0;
+    int wide = in[0] != 0 && in[1] == 0;
+    for (; i + 1 < size; i++) {
+        char c = wide ? in[2 * i] : in[i];
+        if (c == 0 || (wide && in[2 * i + 1] != 0)) break;
+        out[i] = c;
+    }
+    out[i] = 0;
+}
+
+static Window find_titled(Display *d, Window w, const char *title, int depth)
+{
+    Window root, parent, *children = NULL, found = 0;
+    unsigned int n, i;
+    char *name = NULL;
+    if (XFetchName(d, w, &name) && name) {
+        int same = strcmp(name, title) == 0;
+        XFree(name);
+        if (same) return w;
+    }
+    if (depth == 0 || !XQueryTree(d, w, &root, &parent, &children, &n)) return 0;
+    for (i = 0; i < n && !found; i++) found = find_titled(d, children[i], title, depth - 1);
+    if (children) XFree(children);
+    return found;
+}
+
+long FindWindow(const char *class_name, const char *window_name)
+{
+    char title[512];
+    Display *d;
+    Window w;
+    if (!window_name || !(d = open_display())) return 0;
+    title_text(window_name, title, sizeof title);
+    w = find_titled(d, DefaultRootWindow(d), title, 3);
+    XCloseDisplay(d);
+    return (long)w;
+}
+
+/* The window answers as long as it still exists. */
+long SendMessageTimeoutA(long hwnd, int msg, int wparam, int lparam, int flags, int timeout, int result)
+{
+    XWindowAttributes attributes;
+    Display *d = open_display();
+    int exists;
+    if (!d) return 0;
+    exists = XGetWindowAttributes(d, (Window)hwnd, &attributes);
+    XCloseDisplay(d);
+    return exists ? 1 : 0;
+}
+
+int GetWindowThreadProcessId(int hwnd, long *pid)
+{
+    XResClientIdSpec spec = { (XID)hwnd, XRES_CLIENT_ID_PID_MASK };
+    XResClientIdValue *values = NULL;
+    long count = 0, i, found = 0, pid_of;
+    Display *d = open_display();
+    if (!d) return 0;
+    if (XResQueryClientIds(d, 1, &spec, &count, &values) == Success) {
+        for (i = 0; i < count; i++)
+            if ((pid_of = XResGetClientPid(&values[i])) > 0) found = pid_of;
+        XResClientIdsDestroy(count, values);
+    }
+    XCloseDisplay(d);
+    if (pid) *pid = found;
+    return found ? 1 : 0;
+}
+
+int ExitWindowsEx(int type, int reserved)
+{
+    const char *what = (type & 8) ? "EWX_POWEROFF" : (type & 2) ? "EWX_REBOOT" : (type & 1) ? "EWX_SHUTDOWN" : "EWX_LOGOFF";
+    fprintf(stderr, "ExitWindowsEx stand-in: asked for %s (%d); this machine is left running\n", what, type);
+    return 1;
+}
