@@ -177,6 +177,9 @@ Public Class ucUserInterface
     End Sub
 
     Public Function ValidateButtonSettings() As Long
+        ' Validating the pages runs ucToolbarButtons' Validating, which copies every button editor
+        ' into MyConfig, also when focus never left the page.
+        Me.ValidateChildren(ValidationConstraints.None)
         Return 1
     End Function
 
