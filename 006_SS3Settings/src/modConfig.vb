@@ -736,6 +736,8 @@ Module modConfig
         Dim MyFile As System.IO.StreamWriter
 
         Try
+            ' The folder may not exist yet when the browser has never run.
+            My.Computer.FileSystem.CreateDirectory(sPath)
             MyFile = My.Computer.FileSystem.OpenTextFileWriter(sPath & "\config3.xml", False)
 
             MyFile.WriteLine("<Config>")
