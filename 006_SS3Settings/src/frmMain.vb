@@ -237,6 +237,13 @@ Public Class frmMain
         oLogs.TextBox1.Text = MyRegistry.sConfigPath
         oLogs.TextBox2.Text = MyRegistry.sLogPath
 
+        'Administrator
+        oAdmin.TextBox1.Text = MyConfig.sUsername
+        oAdmin.TextBox2.Text = MyConfig.sPassword
+        oAdmin.TextBox3.Text = MyConfig.sKioskID
+        oAdmin.TextBox4.Text = MyConfig.sMailServer
+        oAdmin.CheckBox1.Checked = MyConfig.bMailLinks
+
         'User Interface Settings Basic
 
         '- checkbox settings

@@ -211,12 +211,13 @@ Module modVerfiy
             vForm.TB1.SelectionStart = 0
             vForm.TB1.SelectionLength = 0
             Do
-                ' A successful Find selects the match, so the next search starts just past it. The
-                ' loop ends when no match remains.
+                ' The match is selected (Mono's Find does not select it), so the next search starts
+                ' just past it. The loop ends when no match remains.
                 index = vForm.TB1.Find(sSearchText(x), vForm.TB1.SelectionStart + vForm.TB1.SelectionLength, RichTextBoxFinds.WholeWord)
                 If index = -1 Then
                     Exit Do
                 End If
+                vForm.TB1.Select(index, sSearchText(x).Length)
                 vForm.TB1.SelectionColor = Color.Red
                 vForm.TB1.SelectionFont = fon
             Loop

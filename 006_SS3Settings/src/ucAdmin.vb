@@ -1,16 +1,8 @@
 ''' <summary>
 ''' The administrator's name and password, the kiosk name, the mail server and mail links. The page
-''' is filled from MyConfig when it is first shown and each edit goes straight back.
+''' is filled by frmMain.PopulateForm and each edit goes straight back into MyConfig.
 ''' </summary>
 Public Class ucAdmin
-
-    Private Sub ucAdmin_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        TextBox1.Text = MyConfig.sUsername
-        TextBox2.Text = MyConfig.sPassword
-        TextBox3.Text = MyConfig.sKioskID
-        TextBox4.Text = MyConfig.sMailServer
-        CheckBox1.Checked = MyConfig.bMailLinks
-    End Sub
 
     Private Sub TextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged, TextBox2.TextChanged, TextBox3.TextChanged, TextBox4.TextChanged
         If sender Is TextBox1 Then MyConfig.sUsername = TextBox1.Text
