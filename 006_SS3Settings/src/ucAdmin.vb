@@ -1,10 +1,14 @@
 ''' <summary>
 ''' The administrator's name and password, the kiosk name, the mail server and mail links. The page
-''' is filled from MyConfig when it is first shown and each edit goes straight back.
+''' is filled from MyConfig when it is shown and each edit goes straight back.
 ''' </summary>
 Public Class ucAdmin
 
-    Private Sub ucAdmin_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    ''' <summary>
+    ''' Not on Load: frmMain parents the page before the configuration is loaded.
+    ''' </summary>
+    Private Sub ucAdmin_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Visible = False Then Exit Sub
         TextBox1.Text = MyConfig.sUsername
         TextBox2.Text = MyConfig.sPassword
         TextBox3.Text = MyConfig.sKioskID

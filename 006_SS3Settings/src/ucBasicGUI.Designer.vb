@@ -140,37 +140,37 @@ Partial Class ucBasicGUI
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(320, 50)
+        Me.Label2.Location = New System.Drawing.Point(290, 50)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(180, 13)
         Me.Label2.TabIndex = 9
-        Me.Label2.Text = "Screen saver grace period (seconds):"
+        Me.Label2.Text = "Screen saver grace (seconds):"
         '
         'NumericUpDown1
         '
         Me.NumericUpDown1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.NumericUpDown1.Location = New System.Drawing.Point(520, 48)
+        Me.NumericUpDown1.Location = New System.Drawing.Point(470, 48)
         Me.NumericUpDown1.Maximum = New Decimal(New Integer() {3600, 0, 0, 0})
         Me.NumericUpDown1.Name = "NumericUpDown1"
-        Me.NumericUpDown1.Size = New System.Drawing.Size(64, 20)
+        Me.NumericUpDown1.Size = New System.Drawing.Size(56, 20)
         Me.NumericUpDown1.TabIndex = 10
         '
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(320, 78)
+        Me.Label3.Location = New System.Drawing.Point(290, 78)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(160, 13)
         Me.Label3.TabIndex = 11
-        Me.Label3.Text = "Allowed browsing time (minutes):"
+        Me.Label3.Text = "Allowed time (minutes):"
         '
         'NumericUpDown2
         '
         Me.NumericUpDown2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.NumericUpDown2.Location = New System.Drawing.Point(520, 76)
+        Me.NumericUpDown2.Location = New System.Drawing.Point(470, 76)
         Me.NumericUpDown2.Maximum = New Decimal(New Integer() {1440, 0, 0, 0})
         Me.NumericUpDown2.Name = "NumericUpDown2"
-        Me.NumericUpDown2.Size = New System.Drawing.Size(64, 20)
+        Me.NumericUpDown2.Size = New System.Drawing.Size(56, 20)
         Me.NumericUpDown2.TabIndex = 12
         '
         'ucBasicGUI

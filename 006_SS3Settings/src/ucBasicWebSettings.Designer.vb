@@ -56,7 +56,7 @@ Partial Class ucBasicWebSettings
         Me.TextBox1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TextBox1.Location = New System.Drawing.Point(136, 48)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(440, 20)
+        Me.TextBox1.Size = New System.Drawing.Size(390, 20)
         Me.TextBox1.TabIndex = 2
         '
         'Label2
@@ -73,7 +73,7 @@ Partial Class ucBasicWebSettings
         Me.TextBox2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TextBox2.Location = New System.Drawing.Point(136, 80)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(440, 20)
+        Me.TextBox2.Size = New System.Drawing.Size(390, 20)
         Me.TextBox2.TabIndex = 4
         '
         'Label3
@@ -90,7 +90,7 @@ Partial Class ucBasicWebSettings
         Me.TextBox3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TextBox3.Location = New System.Drawing.Point(136, 112)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(440, 20)
+        Me.TextBox3.Size = New System.Drawing.Size(390, 20)
         Me.TextBox3.TabIndex = 6
         '
         'cbDisclaimer

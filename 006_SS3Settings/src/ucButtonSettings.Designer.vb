@@ -59,7 +59,7 @@ Partial Class ucButtonSettings
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(80, 31)
+        Me.Label1.Location = New System.Drawing.Point(72, 31)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(63, 13)
         Me.Label1.TabIndex = 2
@@ -68,17 +68,17 @@ Partial Class ucButtonSettings
         'txtText
         '
         Me.txtText.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.txtText.Location = New System.Drawing.Point(168, 28)
+        Me.txtText.Location = New System.Drawing.Point(152, 28)
         Me.txtText.Name = "txtText"
-        Me.txtText.Size = New System.Drawing.Size(200, 20)
+        Me.txtText.Size = New System.Drawing.Size(176, 20)
         Me.txtText.TabIndex = 3
         '
         'btnDefault
         '
         Me.btnDefault.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnDefault.Location = New System.Drawing.Point(376, 27)
+        Me.btnDefault.Location = New System.Drawing.Point(336, 27)
         Me.btnDefault.Name = "btnDefault"
-        Me.btnDefault.Size = New System.Drawing.Size(75, 23)
+        Me.btnDefault.Size = New System.Drawing.Size(72, 23)
         Me.btnDefault.TabIndex = 4
         Me.btnDefault.Text = "Defaults"
         Me.btnDefault.UseVisualStyleBackColor = True
@@ -87,7 +87,7 @@ Partial Class ucButtonSettings
         '
         Me.chkVisible.AutoSize = True
         Me.chkVisible.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.chkVisible.Location = New System.Drawing.Point(472, 30)
+        Me.chkVisible.Location = New System.Drawing.Point(424, 30)
         Me.chkVisible.Name = "chkVisible"
         Me.chkVisible.Size = New System.Drawing.Size(56, 17)
         Me.chkVisible.TabIndex = 5
@@ -98,7 +98,7 @@ Partial Class ucButtonSettings
         '
         Me.chkAutoSize.AutoSize = True
         Me.chkAutoSize.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.chkAutoSize.Location = New System.Drawing.Point(472, 56)
+        Me.chkAutoSize.Location = New System.Drawing.Point(424, 56)
         Me.chkAutoSize.Name = "chkAutoSize"
         Me.chkAutoSize.Size = New System.Drawing.Size(69, 17)
         Me.chkAutoSize.TabIndex = 9
@@ -108,7 +108,7 @@ Partial Class ucButtonSettings
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(80, 57)
+        Me.Label2.Location = New System.Drawing.Point(72, 57)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(54, 13)
         Me.Label2.TabIndex = 6
@@ -117,17 +117,17 @@ Partial Class ucButtonSettings
         'txtImage
         '
         Me.txtImage.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.txtImage.Location = New System.Drawing.Point(168, 54)
+        Me.txtImage.Location = New System.Drawing.Point(152, 54)
         Me.txtImage.Name = "txtImage"
-        Me.txtImage.Size = New System.Drawing.Size(200, 20)
+        Me.txtImage.Size = New System.Drawing.Size(176, 20)
         Me.txtImage.TabIndex = 7
         '
         'btnBrowse
         '
         Me.btnBrowse.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnBrowse.Location = New System.Drawing.Point(376, 53)
+        Me.btnBrowse.Location = New System.Drawing.Point(336, 53)
         Me.btnBrowse.Name = "btnBrowse"
-        Me.btnBrowse.Size = New System.Drawing.Size(75, 23)
+        Me.btnBrowse.Size = New System.Drawing.Size(72, 23)
         Me.btnBrowse.TabIndex = 8
         Me.btnBrowse.Text = "Browse..."
         Me.btnBrowse.UseVisualStyleBackColor = True
@@ -136,7 +136,7 @@ Partial Class ucButtonSettings
         '
         Me.chkDefaultImage.AutoSize = True
         Me.chkDefaultImage.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.chkDefaultImage.Location = New System.Drawing.Point(168, 80)
+        Me.chkDefaultImage.Location = New System.Drawing.Point(152, 80)
         Me.chkDefaultImage.Name = "chkDefaultImage"
         Me.chkDefaultImage.Size = New System.Drawing.Size(128, 17)
         Me.chkDefaultImage.TabIndex = 10

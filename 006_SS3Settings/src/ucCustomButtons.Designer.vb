@@ -70,7 +70,7 @@ Partial Class ucCustomButtons
         Me.TextBox1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TextBox1.Location = New System.Drawing.Point(96, 70)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(480, 20)
+        Me.TextBox1.Size = New System.Drawing.Size(430, 20)
         Me.TextBox1.TabIndex = 3
         '
         'PictureBox3
@@ -96,7 +96,7 @@ Partial Class ucCustomButtons
         Me.TextBox2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TextBox2.Location = New System.Drawing.Point(96, 134)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(480, 20)
+        Me.TextBox2.Size = New System.Drawing.Size(430, 20)
         Me.TextBox2.TabIndex = 6
         '
         'PictureBox5
@@ -122,7 +122,7 @@ Partial Class ucCustomButtons
         Me.TextBox3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TextBox3.Location = New System.Drawing.Point(96, 198)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(480, 20)
+        Me.TextBox3.Size = New System.Drawing.Size(430, 20)
         Me.TextBox3.TabIndex = 9
         '
         'ucCustomButtons

@@ -74,7 +74,7 @@ Partial Class ucMailSettings
         Me.TextBox2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TextBox2.Location = New System.Drawing.Point(160, 68)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(416, 20)
+        Me.TextBox2.Size = New System.Drawing.Size(366, 20)
         Me.TextBox2.TabIndex = 3
         '
         'RadioButton2
@@ -100,7 +100,7 @@ Partial Class ucMailSettings
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(224, 136)
+        Me.Label3.Location = New System.Drawing.Point(208, 136)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(71, 13)
         Me.Label3.TabIndex = 6
@@ -111,15 +111,15 @@ Partial Class ucMailSettings
         Me.TextBox6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TextBox6.Location = New System.Drawing.Point(56, 156)
         Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(160, 20)
+        Me.TextBox6.Size = New System.Drawing.Size(144, 20)
         Me.TextBox6.TabIndex = 7
         '
         'TextBox1
         '
         Me.TextBox1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.TextBox1.Location = New System.Drawing.Point(224, 156)
+        Me.TextBox1.Location = New System.Drawing.Point(208, 156)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(352, 20)
+        Me.TextBox1.Size = New System.Drawing.Size(318, 20)
         Me.TextBox1.TabIndex = 8
         '
         'TextBox7
@@ -127,15 +127,15 @@ Partial Class ucMailSettings
         Me.TextBox7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TextBox7.Location = New System.Drawing.Point(56, 184)
         Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(160, 20)
+        Me.TextBox7.Size = New System.Drawing.Size(144, 20)
         Me.TextBox7.TabIndex = 9
         '
         'TextBox3
         '
         Me.TextBox3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.TextBox3.Location = New System.Drawing.Point(224, 184)
+        Me.TextBox3.Location = New System.Drawing.Point(208, 184)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(352, 20)
+        Me.TextBox3.Size = New System.Drawing.Size(318, 20)
         Me.TextBox3.TabIndex = 10
         '
         'TextBox8
@@ -143,15 +143,15 @@ Partial Class ucMailSettings
         Me.TextBox8.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TextBox8.Location = New System.Drawing.Point(56, 212)
         Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(160, 20)
+        Me.TextBox8.Size = New System.Drawing.Size(144, 20)
         Me.TextBox8.TabIndex = 11
         '
         'TextBox4
         '
         Me.TextBox4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.TextBox4.Location = New System.Drawing.Point(224, 212)
+        Me.TextBox4.Location = New System.Drawing.Point(208, 212)
         Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(352, 20)
+        Me.TextBox4.Size = New System.Drawing.Size(318, 20)
         Me.TextBox4.TabIndex = 12
         '
         'TextBox9
@@ -159,15 +159,15 @@ Partial Class ucMailSettings
         Me.TextBox9.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TextBox9.Location = New System.Drawing.Point(56, 240)
         Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(160, 20)
+        Me.TextBox9.Size = New System.Drawing.Size(144, 20)
         Me.TextBox9.TabIndex = 13
         '
         'TextBox5
         '
         Me.TextBox5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.TextBox5.Location = New System.Drawing.Point(224, 240)
+        Me.TextBox5.Location = New System.Drawing.Point(208, 240)
         Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(352, 20)
+        Me.TextBox5.Size = New System.Drawing.Size(318, 20)
         Me.TextBox5.TabIndex = 14
         '
         'ucMailSettings

@@ -67,24 +67,24 @@ Partial Class ucWebRestrictions
         Me.ListBox1.FormattingEnabled = True
         Me.ListBox1.Location = New System.Drawing.Point(16, 58)
         Me.ListBox1.Name = "ListBox1"
-        Me.ListBox1.Size = New System.Drawing.Size(200, 210)
+        Me.ListBox1.Size = New System.Drawing.Size(160, 145)
         Me.ListBox1.TabIndex = 2
         '
         'TextBox1
         '
         Me.TextBox1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.TextBox1.Location = New System.Drawing.Point(16, 280)
+        Me.TextBox1.Location = New System.Drawing.Point(16, 216)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(120, 20)
+        Me.TextBox1.Size = New System.Drawing.Size(104, 20)
         Me.TextBox1.TabIndex = 3
         '
         'Button1
         '
         Me.Button1.BackColor = System.Drawing.SystemColors.Control
         Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button1.Location = New System.Drawing.Point(144, 279)
+        Me.Button1.Location = New System.Drawing.Point(124, 215)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(72, 23)
+        Me.Button1.Size = New System.Drawing.Size(52, 23)
         Me.Button1.TabIndex = 4
         Me.Button1.Text = "Add"
         Me.Button1.UseVisualStyleBackColor = False
@@ -93,9 +93,9 @@ Partial Class ucWebRestrictions
         '
         Me.Button2.BackColor = System.Drawing.SystemColors.Control
         Me.Button2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button2.Location = New System.Drawing.Point(224, 58)
+        Me.Button2.Location = New System.Drawing.Point(184, 58)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(80, 23)
+        Me.Button2.Size = New System.Drawing.Size(76, 23)
         Me.Button2.TabIndex = 5
         Me.Button2.Text = "Remove"
         Me.Button2.UseVisualStyleBackColor = False
@@ -104,9 +104,9 @@ Partial Class ucWebRestrictions
         '
         Me.Button3.BackColor = System.Drawing.SystemColors.Control
         Me.Button3.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button3.Location = New System.Drawing.Point(224, 88)
+        Me.Button3.Location = New System.Drawing.Point(184, 88)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(80, 23)
+        Me.Button3.Size = New System.Drawing.Size(76, 23)
         Me.Button3.TabIndex = 6
         Me.Button3.Text = "Clear"
         Me.Button3.UseVisualStyleBackColor = False
@@ -115,9 +115,9 @@ Partial Class ucWebRestrictions
         '
         Me.Button4.BackColor = System.Drawing.SystemColors.Control
         Me.Button4.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button4.Location = New System.Drawing.Point(224, 118)
+        Me.Button4.Location = New System.Drawing.Point(184, 118)
         Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(80, 23)
+        Me.Button4.Size = New System.Drawing.Size(76, 23)
         Me.Button4.TabIndex = 7
         Me.Button4.Text = "Import..."
         Me.Button4.UseVisualStyleBackColor = False
@@ -126,9 +126,9 @@ Partial Class ucWebRestrictions
         '
         Me.Button5.BackColor = System.Drawing.SystemColors.Control
         Me.Button5.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button5.Location = New System.Drawing.Point(224, 148)
+        Me.Button5.Location = New System.Drawing.Point(184, 148)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(80, 23)
+        Me.Button5.Size = New System.Drawing.Size(76, 23)
         Me.Button5.TabIndex = 8
         Me.Button5.Text = "Default list"
         Me.Button5.UseVisualStyleBackColor = False
@@ -136,7 +136,7 @@ Partial Class ucWebRestrictions
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(320, 40)
+        Me.Label2.Location = New System.Drawing.Point(272, 40)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(89, 13)
         Me.Label2.TabIndex = 9
@@ -146,26 +146,26 @@ Partial Class ucWebRestrictions
         '
         Me.ListBox2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.ListBox2.FormattingEnabled = True
-        Me.ListBox2.Location = New System.Drawing.Point(320, 58)
+        Me.ListBox2.Location = New System.Drawing.Point(272, 58)
         Me.ListBox2.Name = "ListBox2"
-        Me.ListBox2.Size = New System.Drawing.Size(208, 210)
+        Me.ListBox2.Size = New System.Drawing.Size(170, 145)
         Me.ListBox2.TabIndex = 10
         '
         'TextBox2
         '
         Me.TextBox2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.TextBox2.Location = New System.Drawing.Point(320, 280)
+        Me.TextBox2.Location = New System.Drawing.Point(272, 216)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(128, 20)
+        Me.TextBox2.Size = New System.Drawing.Size(114, 20)
         Me.TextBox2.TabIndex = 11
         '
         'Button6
         '
         Me.Button6.BackColor = System.Drawing.SystemColors.Control
         Me.Button6.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button6.Location = New System.Drawing.Point(456, 279)
+        Me.Button6.Location = New System.Drawing.Point(390, 215)
         Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(72, 23)
+        Me.Button6.Size = New System.Drawing.Size(52, 23)
         Me.Button6.TabIndex = 12
         Me.Button6.Text = "Add"
         Me.Button6.UseVisualStyleBackColor = False
@@ -174,9 +174,9 @@ Partial Class ucWebRestrictions
         '
         Me.Button7.BackColor = System.Drawing.SystemColors.Control
         Me.Button7.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button7.Location = New System.Drawing.Point(536, 58)
+        Me.Button7.Location = New System.Drawing.Point(450, 58)
         Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(80, 23)
+        Me.Button7.Size = New System.Drawing.Size(76, 23)
         Me.Button7.TabIndex = 13
         Me.Button7.Text = "Remove"
         Me.Button7.UseVisualStyleBackColor = False
@@ -185,9 +185,9 @@ Partial Class ucWebRestrictions
         '
         Me.Button8.BackColor = System.Drawing.SystemColors.Control
         Me.Button8.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button8.Location = New System.Drawing.Point(536, 88)
+        Me.Button8.Location = New System.Drawing.Point(450, 88)
         Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(80, 23)
+        Me.Button8.Size = New System.Drawing.Size(76, 23)
         Me.Button8.TabIndex = 14
         Me.Button8.Text = "Clear"
         Me.Button8.UseVisualStyleBackColor = False
@@ -196,9 +196,9 @@ Partial Class ucWebRestrictions
         '
         Me.Button9.BackColor = System.Drawing.SystemColors.Control
         Me.Button9.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button9.Location = New System.Drawing.Point(536, 118)
+        Me.Button9.Location = New System.Drawing.Point(450, 118)
         Me.Button9.Name = "Button9"
-        Me.Button9.Size = New System.Drawing.Size(80, 23)
+        Me.Button9.Size = New System.Drawing.Size(76, 23)
         Me.Button9.TabIndex = 15
         Me.Button9.Text = "Import..."
         Me.Button9.UseVisualStyleBackColor = False
@@ -206,11 +206,11 @@ Partial Class ucWebRestrictions
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(16, 316)
+        Me.Label3.Location = New System.Drawing.Point(16, 248)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(480, 13)
+        Me.Label3.Size = New System.Drawing.Size(400, 26)
         Me.Label3.TabIndex = 16
-        Me.Label3.Text = "File types are added without the dot, e.g. exe; websites as patterns, e.g. http://www.example.com/*"
+        Me.Label3.Text = "File types are added without the dot, e.g. exe;" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "websites as patterns, e.g. http://www.example.com/*"
         '
         'OpenFileDialog1
         '
