@@ -622,6 +622,7 @@ Module modGlobal
                 .btnSEARCH.Visible = xDoc.DocumentElement.Item("SimpleSearch").InnerText
                 .btnSEARCH.Text = xDoc.DocumentElement.Item("lblSearch").InnerText
                 .btnSEARCH.AutoSize = xDoc.DocumentElement.Item("asSearch").InnerText
+                .btnSEARCH.Tag = xDoc.DocumentElement.Item("SearchPage").InnerText
                 .btnSEARCH.ToolTipText = .btnSEARCH.Text
                 If xDoc.DocumentElement.Item("imSearch").InnerText <> "" Then
                     tRight = My.Computer.FileSystem.FileExists(xDoc.DocumentElement.Item("imSearch").InnerText)
@@ -649,6 +650,7 @@ Module modGlobal
                 .btnMail.Visible = xDoc.DocumentElement.Item("SimpleMail").InnerText
                 .btnMail.Text = xDoc.DocumentElement.Item("lblMail").InnerText
                 .btnMail.AutoSize = xDoc.DocumentElement.Item("asMail").InnerText
+                .btnMail.Tag = xDoc.DocumentElement.Item("MailPage").InnerText
                 .btnMail.ToolTipText = .btnMail.Text
                 If xDoc.DocumentElement.Item("imMail").InnerText <> "" Then
                     tRight = My.Computer.FileSystem.FileExists(xDoc.DocumentElement.Item("imMail").InnerText)
@@ -806,7 +808,7 @@ Module modGlobal
                 Try
                     .btnZoomIN.Visible = xDoc.DocumentElement.Item("Zin").InnerText
                     .btnZoomIN.Text = xDoc.DocumentElement.Item("lblZin").InnerText
-                    .btnZoomIN.AutoSize = xDoc.DocumentElement.Item("asZint").InnerText
+                    .btnZoomIN.AutoSize = xDoc.DocumentElement.Item("asZin").InnerText
                     .btnZoomIN.ToolTipText = .btnZoomIN.Text
                     If xDoc.DocumentElement.Item("imZin").InnerText <> "" Then
                         tRight = My.Computer.FileSystem.FileExists(xDoc.DocumentElement.Item("imZin").InnerText)

@@ -1,5 +1,3 @@
-Imports SS3Browser.modInternet
-Imports SS3Browser.modAccess
 Module modURLControl
 
     Private colExtensions As New Collection
@@ -254,7 +252,7 @@ Module modURLControl
                         'no action
                         Exit Function
 
-                    Case CloseMode.cmSupportCall
+                    Case CloseMode.cmCallSupport
                         lngRet = CallSupport()
                     Case Else
 
