@@ -1,4 +1,3 @@
-Imports SS3Browser.frmBrowser
 Module modMail
 
     Public Structure MailData
