@@ -1,0 +1,250 @@
+Imports NUnit.Framework
+Imports SS3Browser
+
+<TestFixture>
+Public Class SS3BrowserTests
+    Private ReadOnly sData As String = modFileRoutines.fGetApplicationDataPath()
+    Private oServer As Net.HttpListener
+    Private sBase As String
+
+    ''' <summary>Serves "<title>path</title>text of path" for every path but /missing (404), on loopback.</summary>
+    <OneTimeSetUp>
+    Public Sub Serve()
+        Dim nPort As Integer = New Random().Next(20000, 40000)
+        oServer = New Net.HttpListener
+        oServer.Prefixes.Add("http://127.0.0.1:" & nPort & "/")
+        oServer.Start()
+        Dim oAnswer As AsyncCallback = Nothing
+        oAnswer = Sub(ar As IAsyncResult)
+                      Try
+                          Dim c As Net.HttpListenerContext = oServer.EndGetContext(ar)
+                          oServer.BeginGetContext(oAnswer, Nothing)
+                          Dim sPath As String = c.Request.Url.AbsolutePath.TrimStart("/"c)
+                          If sPath = "missing" Then c.Response.StatusCode = 404
+                          Dim b As Byte() = Text.Encoding.UTF8.GetBytes("<html><title>" & sPath & "</title><body>text of " & sPath & "</body></html>")
+                          c.Response.OutputStream.Write(b, 0, b.Length)
+                          c.Response.Close()
+                      Catch ex As Exception
+                      End Try
+                  End Sub
+        oServer.BeginGetContext(oAnswer, Nothing)
+        sBase = "http://127.0.0.1:" & nPort & "/"
+    End Sub
+
+    <OneTimeTearDown>
+    Public Sub StopServing()
+        oServer.Close()
+    End Sub
+
+    ''' <summary>A config3.xml with every element LoadDefaults reads, changed by sSet ("Element=value" each).</summary>
+    Private Sub WriteConfig(ByVal ParamArray sSet() As String)
+        Dim x As New XElement("Config")
+        For Each s As String In {"Back", "Forward", "Stop", "Refresh", "Home", "Print", "Search", "SearchPlus", "News", "Mail", "MailPlus", "NewTab", "Down", "Up", "LogOff", "Custom1", "Custom2", "Custom3", "Zout", "Zin", "Zrst"}
+            x.Add(New XElement(If(s = "Search" Or s = "Mail", "Simple" & s, s), "True"), New XElement("lbl" & s, s), New XElement("as" & s, "False"), New XElement("im" & s, ""))
+        Next
+        For i As Integer = 1 To 4
+            x.Add(New XElement("SearchName" & i, "S" & i), New XElement("SearchPage" & i, sBase & "search" & i), New XElement("MailName" & i, "M" & i), New XElement("MailPage" & i, ""))
+            If i < 4 Then x.Add(New XElement("urlCustom" & i, sBase & "custom" & i))
+        Next
+        For Each s As String In {"ShowToolBar=True", "ShowAddressBar=True", "HomePage=" & sBase & "home", "NewsPage=" & sBase & "news", "NewTabPage=" & sBase & "newtab",
+                                 "SearchPage=" & sBase & "search", "MailPage=" & sBase & "mail", "KioskName=Kiosk", "TabMenu=True", "TabDblClick=True", "MailLinks=False",
+                                 "MailServer=127.0.0.1", "ScrSvrGrace=5", "AdminUN=admin", "AdminPW=asecret", "ShowMsgs=False", "Disclaimer=", "DAst=True", "DAstVoice=False",
+                                 "DAstZoom=True", "DAstVoiceIndex=0"}.Concat(sSet)
+            x.SetElementValue(s.Split("="c)(0), s.Substring(s.IndexOf("="c) + 1))
+        Next
+        IO.Directory.CreateDirectory(sData)
+        x.Save(IO.Path.Combine(sData, "config3.xml"))
+    End Sub
+
+    Private Sub WriteLists(ByVal sGood As String, ByVal sBad As String, ByVal sExt As String)
+        IO.File.WriteAllText(IO.Path.Combine(sData, "goodURLs.txt"), sGood)
+        IO.File.WriteAllText(IO.Path.Combine(sData, "badURLs.txt"), sBad)
+        IO.File.WriteAllText(IO.Path.Combine(sData, "badExtensions.txt"), sExt)
+    End Sub
+
+    Private Sub WaitFor(ByVal bDone As Func(Of Boolean))
+        Dim tEnd As Date = Now.AddSeconds(10)
+        While Not bDone() AndAlso Now < tEnd
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+    Private Function Caption(Optional ByVal nTab As Integer = 0) As String
+        Return CType(modGlobal.Tabs(If(nTab = 0, modGlobal.nCurTab, nTab)), WebTab).TabCaption
+    End Function
+
+    ''' <summary>Starts a new main window the way the program does and waits for its first page.</summary>
+    Private Function StartBrowser(ByVal sFirst As String) As frmBrowser
+        Global.SS3Browser.My.MyProject.Forms.frmBrowser = Nothing
+        modGlobal.Tabs = New Collection
+        modGlobal.Webs = New Collection
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\Selvalor\SimpleSurf3", False)
+        Dim f As frmBrowser = Global.SS3Browser.My.MyProject.Forms.frmBrowser
+        f.Show()
+        WaitFor(Function() Caption(1) = sFirst)
+        Return f
+    End Function
+
+    Private Function LogText(ByVal sFile As String) As String
+        Return IO.File.ReadAllText(IO.Path.Combine(modFileRoutines.fLogPath(), sFile))
+    End Function
+
+    <Test>
+    Public Sub StartFollowsTheConfigAndOpensTheHomePage()
+        WriteConfig("News=False", "DAstZoom=False")
+        WriteLists("", "", "")
+        Dim f As frmBrowser = StartBrowser("home")
+        Assert.That(Caption(), [Is].EqualTo("home"))
+        Assert.That(f.NavCombo.Text, [Is].EqualTo(sBase & "home"))
+        Assert.That(f.btnNEWS.Visible, [Is].False)
+        Assert.That(f.btnDAZoomIN.Visible, [Is].False)
+        Assert.That(f.btnSEARCH.Tag, [Is].EqualTo(sBase & "search"))
+        Assert.That(f.Text, [Is].EqualTo("Simple Surf"))
+        Assert.That(LogText("bootlog.sev"), Does.Contain("|0|1002|Reading XML from : '" & sData & "\config3.xml' complete."))
+        Assert.That(LogText("web" & Format(Now, "yyyy-MM-dd") & ".log"), Does.Contain("OK:" & vbTab & sBase & "home"))
+
+        WriteConfig("Disclaimer=" & sBase & "terms")
+        f = StartBrowser("terms")
+        ' The disclaimer page locks the bar until the user leaves it.
+        Assert.That(f.AddressBar.Enabled, [Is].False)
+    End Sub
+
+    <Test>
+    Public Sub ButtonsGoWhereTheyShould()
+        WriteConfig()
+        WriteLists("", "", "")
+        Dim f As frmBrowser = StartBrowser("home")
+        For Each o As Object In {f.btnNEWS, "news", f.btnSEARCH, "search", f.btnMail, "mail", f.btnCustom2, "custom2", f.ddSearch3, "search3", f.btnBACK, "custom2", f.btnFORWARD, "search3", f.btnHOME, "home"}
+            If TypeOf o Is String Then
+                WaitFor(Function() Caption() = o)
+                Assert.That(Caption(), [Is].EqualTo(o))
+            Else
+                o.PerformClick()
+            End If
+        Next
+        Assert.That(f.ddMail1.Visible, [Is].False)
+        modGlobal.GoToURL(sBase & "missing")
+        WaitFor(Function() LogText("web" & Format(Now, "yyyy-MM-dd") & ".log").Contains("BANNED:" & vbTab & sBase & "missing"))
+        Assert.That(LogText("web" & Format(Now, "yyyy-MM-dd") & ".log"), Does.Contain("BANNED:" & vbTab & sBase & "missing"))
+    End Sub
+
+    <Test>
+    Public Sub RestrictedPagesAreStopped()
+        WriteConfig()
+        WriteLists(sBase & "*", sBase & "bad", ".pdf")
+        StartBrowser("home")
+        For Each s As String In {"http://localhost/", sBase & "bad", sBase & "file.pdf"}
+            modGlobal.GoToURL(s)
+            Assert.That(Caption(), [Is].EqualTo("home"), s)
+        Next
+    End Sub
+
+    <Test>
+    Public Sub TabsOpenFocusAndClose()
+        WriteConfig()
+        WriteLists("", "", "")
+        Dim f As frmBrowser = StartBrowser("home")
+        f.btnNewTab.PerformClick()
+        WaitFor(Function() Caption() = "newtab")
+        Assert.That(modGlobal.Tabs.Count, [Is].EqualTo(2))
+        Assert.That(modGlobal.nCurTab, [Is].EqualTo(2))
+        modGlobal.FocusTab(1)
+        Assert.That(f.NavCombo.Text, [Is].EqualTo(sBase & "home"))
+        modGlobal.CloseTab(1)
+        Assert.That(Caption(), [Is].EqualTo("newtab"))
+        modGlobal.CloseTab(1)
+        WaitFor(Function() Caption() = "home")
+        Assert.That(modGlobal.Tabs.Count, [Is].EqualTo(1))
+        Assert.That(Caption(), [Is].EqualTo("home"))
+    End Sub
+
+    <Test>
+    Public Sub AdminActionsNeedTheRightPassword()
+        WriteConfig()
+        WriteLists("", "", "")
+        StartBrowser("home")
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\Selvalor\WatchDog3", False)
+        modURLControl.ProcessActionCommand("action:shutdown=admin+wrong")
+        Assert.That(Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\Selvalor\WatchDog3"), [Is].Null)
+        modURLControl.ProcessActionCommand("action:callsupport")
+        Assert.That(LogText("bootlog.sev"), Does.Contain("|1|1031|Call Support not found on system."))
+        modURLControl.ProcessActionCommand("action:shutdown=admin+asecret")
+        Assert.That(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\Selvalor\WatchDog3", "AppState", ""), [Is].EqualTo("shutdown"))
+        Assert.That(modGlobal.Tabs.Count, [Is].EqualTo(1))
+    End Sub
+
+    <Test>
+    Public Sub ListsFilterTheirLinesAndMatchWholeAddresses()
+        Dim sWork As String = IO.Path.Combine(IO.Path.GetTempPath(), "ss3browser-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(sWork)
+        IO.File.WriteAllLines(IO.Path.Combine(sWork, "good"), {"http://*.good.example/*", "", "*", "a."})
+        IO.File.WriteAllLines(IO.Path.Combine(sWork, "bad"), {"http://www.good.example/bad"})
+        IO.File.WriteAllLines(IO.Path.Combine(sWork, "ext"), {"*.PDF", ".exe", "zip"})
+        Assert.That(modURLControl.LoadWebsites(IO.Path.Combine(sWork, "good")), [Is].True)
+        Assert.That(modURLControl.LoadBlacklist(IO.Path.Combine(sWork, "bad")), [Is].True)
+        Assert.That(modURLControl.LoadExtensions(IO.Path.Combine(sWork, "ext")), [Is].True)
+        Assert.That(modURLControl.AllowWebsite("http://www.good.example/page"), [Is].True)
+        Assert.That(modURLControl.AllowWebsite("about:blank"), [Is].True)
+        Assert.That(modURLControl.AllowWebsite("a."), [Is].False)
+        Assert.That(modURLControl.AllowWebsite("http://other.example/"), [Is].False)
+        Assert.That(modURLControl.AllowWebsite("HTTP://WWW.GOOD.EXAMPLE/BAD"), [Is].False)
+        Assert.That(modURLControl.AllowExtension("http://a/file.pdf"), [Is].False)
+        Assert.That(modURLControl.AllowExtension("http://a/x.zip"), [Is].False)
+        Assert.That(modURLControl.AllowExtension("http://a/file.pdf?x=1"), [Is].True)
+        ' A missing file empties the list, and an empty list lets everything through.
+        Assert.That(modURLControl.LoadWebsites(IO.Path.Combine(sWork, "none")), [Is].False)
+        Assert.That(modURLControl.LoadBlacklist(IO.Path.Combine(sWork, "none")), [Is].False)
+        Assert.That(modURLControl.LoadExtensions(IO.Path.Combine(sWork, "none")), [Is].False)
+        Assert.That(modURLControl.AllowWebsite("http://other.example/"), [Is].True)
+        Assert.That(modURLControl.AllowExtension("http://a/file.pdf"), [Is].True)
+        IO.Directory.Delete(sWork, True)
+    End Sub
+
+    <Test>
+    Public Sub SortMailToSplitsAddressAndSubject()
+        Dim d As modMail.MailData = modMail.SortMailTo("mailto:desk@lib.example?Subject=Opening%20hours")
+        Assert.That(d.MailTo, [Is].EqualTo("desk@lib.example"))
+        Assert.That(d.Subject, [Is].EqualTo("Opening hours"))
+        d = modMail.SortMailTo("mailto:desk@lib.example")
+        Assert.That(d.MailTo, [Is].EqualTo("desk@lib.example"))
+        Assert.That(d.Subject, [Is].Empty)
+        Assert.Throws(Of ArgumentException)(Sub() modMail.SortMailTo("mail"))
+    End Sub
+
+    <Test>
+    Public Sub TabStripAndProgressBarRules()
+        Assert.That(modGlobal.MaxTabs(1024), [Is].EqualTo(6))
+        Assert.That(modGlobal.MaxTabs(197), [Is].EqualTo(0))
+        Dim f As frmBrowser = Global.SS3Browser.My.MyProject.Forms.frmBrowser
+        Assert.That(modGlobal.SetProgressBar(0, 5), [Is].True)
+        Assert.That({f.NavProgBar.Maximum, f.NavProgBar.Value}, [Is].EqualTo({10, 5}))
+        modGlobal.SetProgressBar(3, 7)
+        Assert.That({f.NavProgBar.Maximum, f.NavProgBar.Value}, [Is].EqualTo({7, 7}))
+        modGlobal.SetProgressBar(-1, -4)
+        Assert.That({f.NavProgBar.Maximum, f.NavProgBar.Value}, [Is].EqualTo({0, 0}))
+    End Sub
+
+    <Test>
+    Public Sub LoadDefaultsKeepsOptionalElementsAndReportsAFailure()
+        WriteConfig()
+        Dim sFile As String = IO.Path.Combine(sData, "config3.xml")
+        Dim x As XElement = XElement.Load(sFile)
+        x.Element("Zin").Remove()
+        x.Element("DAstVoiceIndex").Remove()
+        x.Element("AdminUN").Value = New clsCrypto().EncryptString128Bit("boss", modGlobal.sCryptoKey)
+        x.Save(sFile)
+        Dim f As frmBrowser = Global.SS3Browser.My.MyProject.Forms.frmBrowser
+        f.btnZoomIN.Text = "before"
+        Assert.That(modGlobal.LoadDefaults(), [Is].EqualTo(1))
+        Assert.That(f.btnZoomIN.Text, [Is].EqualTo("before"))
+        Assert.That(modGlobal.bDAssistant, [Is].False)
+        Assert.That(modGlobal.sAUN, [Is].EqualTo("boss"))
+        Assert.That(modGlobal.sAPW, [Is].EqualTo("asecret"))
+
+        x.Element("HomePage").Remove()
+        x.Save(sFile)
+        Assert.That(modGlobal.LoadDefaults(), [Is].EqualTo(0))
+        Assert.That(LogText("bootlog.sev"), Does.EndWith("|1|5001|Reading XML from : '" & sData & "\config3.xml' failed." & Environment.NewLine))
+    End Sub
+End Class
