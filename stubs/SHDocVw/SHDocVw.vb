@@ -90,7 +90,7 @@ Namespace Global.AxSHDocVw
         Public ReadOnly Property LocationURL As String = ""
         Public ReadOnly Property Document As HTMLDocument
 
-        Private oView As New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill}
+        Private oView As New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Vertical, .Dock = DockStyle.Fill}
         Private oHistory As New List(Of String)
         Private nAt As Integer = -1
         Private oClient As WebClient
@@ -98,6 +98,11 @@ Namespace Global.AxSHDocVw
         Public Sub New()
             Controls.Add(oView)
             _Document = New HTMLDocument With {.body = New HTMLBody With {.oView = oView}}
+        End Sub
+
+        ''' <summary>Mono sizes a multiline TextBox back to one line when its handle is made or its font changes.</summary>
+        Protected Overrides Sub OnCreateControl()
+            PerformLayout()
         End Sub
 
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
@@ -133,7 +138,7 @@ Namespace Global.AxSHDocVw
 
         Public Sub ExecWB(ByVal cmdID As SHDocVw.OLECMDID, ByVal cmdexecopt As SHDocVw.OLECMDEXECOPT, Optional ByVal pvaIn As Object = Nothing, Optional ByVal pvaOut As Object = Nothing)
             If cmdID = SHDocVw.OLECMDID.OLECMDID_PRINT Then Console.Error.WriteLine(Document.body.innertext)
-            If cmdID = SHDocVw.OLECMDID.OLECMDID_OPTICAL_ZOOM Then oView.Font = New Font(Font.FontFamily, Font.Size * pvaIn / 100)
+            If cmdID = SHDocVw.OLECMDID.OLECMDID_OPTICAL_ZOOM Then oView.Font = New Font(Font.FontFamily, Font.Size * pvaIn / 100) : PerformLayout()
         End Sub
 
         ''' <summary>Navigates to sURL, which becomes history entry nEntry once it has loaded.</summary>
@@ -177,7 +182,7 @@ Namespace Global.AxSHDocVw
             _LocationURL = sURL
             Document.Title = System.Net.WebUtility.HtmlDecode(Regex.Match(sPage, "<title[^>]*>(.*?)</title>", RegexOptions.IgnoreCase Or RegexOptions.Singleline).Groups(1).Value).Trim
             sPage = Regex.Replace(sPage, "<(head|script|style)\b.*?</\1>", "", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
-            sPage = Regex.Replace(sPage, "<(br|p|div|h\d|li|tr)\b[^>]*>", vbCrLf, RegexOptions.IgnoreCase)
+            sPage = Regex.Replace(sPage, "</?(br|p|div|h\d|li|tr)\b[^>]*>", vbCrLf, RegexOptions.IgnoreCase)
             Document.body.innertext = System.Net.WebUtility.HtmlDecode(Regex.Replace(sPage, "<[^>]*>", "")).Trim
             oView.Text = Document.body.innertext
             RaiseEvent NavigateComplete2(Me, New DWebBrowserEvents2_NavigateComplete2Event)
