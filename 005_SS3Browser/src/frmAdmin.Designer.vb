@@ -1,0 +1,131 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmAdmin
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.UsernameLabel = New System.Windows.Forms.Label
+        Me.UsernameTextBox = New System.Windows.Forms.TextBox
+        Me.PasswordLabel = New System.Windows.Forms.Label
+        Me.PasswordTextBox = New System.Windows.Forms.TextBox
+        Me.MethodLabel = New System.Windows.Forms.Label
+        Me.MethodComboBox = New System.Windows.Forms.ComboBox
+        Me.OK = New System.Windows.Forms.Button
+        Me.Cancel = New System.Windows.Forms.Button
+        Me.SuspendLayout()
+        '
+        'UsernameLabel
+        '
+        Me.UsernameLabel.Location = New System.Drawing.Point(12, 12)
+        Me.UsernameLabel.Name = "UsernameLabel"
+        Me.UsernameLabel.Size = New System.Drawing.Size(220, 20)
+        Me.UsernameLabel.TabIndex = 0
+        Me.UsernameLabel.Text = "&User name"
+        '
+        'UsernameTextBox
+        '
+        Me.UsernameTextBox.Location = New System.Drawing.Point(12, 32)
+        Me.UsernameTextBox.Name = "UsernameTextBox"
+        Me.UsernameTextBox.Size = New System.Drawing.Size(220, 20)
+        Me.UsernameTextBox.TabIndex = 1
+        '
+        'PasswordLabel
+        '
+        Me.PasswordLabel.Location = New System.Drawing.Point(12, 60)
+        Me.PasswordLabel.Name = "PasswordLabel"
+        Me.PasswordLabel.Size = New System.Drawing.Size(220, 20)
+        Me.PasswordLabel.TabIndex = 2
+        Me.PasswordLabel.Text = "&Password"
+        '
+        'PasswordTextBox
+        '
+        Me.PasswordTextBox.Location = New System.Drawing.Point(12, 80)
+        Me.PasswordTextBox.Name = "PasswordTextBox"
+        Me.PasswordTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.PasswordTextBox.Size = New System.Drawing.Size(220, 20)
+        Me.PasswordTextBox.TabIndex = 3
+        '
+        'MethodLabel
+        '
+        Me.MethodLabel.Location = New System.Drawing.Point(12, 108)
+        Me.MethodLabel.Name = "MethodLabel"
+        Me.MethodLabel.Size = New System.Drawing.Size(220, 20)
+        Me.MethodLabel.TabIndex = 4
+        Me.MethodLabel.Text = "&Action"
+        '
+        'MethodComboBox
+        '
+        Me.MethodComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.MethodComboBox.Items.AddRange(New Object() {"Close the browser", "Restart the browser", "Restart the computer", "Turn off the computer", "Call support", "Log off Windows"})
+        Me.MethodComboBox.Location = New System.Drawing.Point(12, 128)
+        Me.MethodComboBox.Name = "MethodComboBox"
+        Me.MethodComboBox.Size = New System.Drawing.Size(220, 21)
+        Me.MethodComboBox.TabIndex = 5
+        '
+        'OK
+        '
+        Me.OK.Location = New System.Drawing.Point(40, 164)
+        Me.OK.Name = "OK"
+        Me.OK.Size = New System.Drawing.Size(94, 23)
+        Me.OK.TabIndex = 6
+        Me.OK.Text = "&OK"
+        '
+        'Cancel
+        '
+        Me.Cancel.Location = New System.Drawing.Point(138, 164)
+        Me.Cancel.Name = "Cancel"
+        Me.Cancel.Size = New System.Drawing.Size(94, 23)
+        Me.Cancel.TabIndex = 7
+        Me.Cancel.Text = "&Cancel"
+        '
+        'frmAdmin
+        '
+        Me.AcceptButton = Me.OK
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.CancelButton = Me.Cancel
+        Me.ClientSize = New System.Drawing.Size(244, 199)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.Cancel)
+        Me.Controls.Add(Me.OK)
+        Me.Controls.Add(Me.MethodComboBox)
+        Me.Controls.Add(Me.MethodLabel)
+        Me.Controls.Add(Me.PasswordTextBox)
+        Me.Controls.Add(Me.PasswordLabel)
+        Me.Controls.Add(Me.UsernameTextBox)
+        Me.Controls.Add(Me.UsernameLabel)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.Name = "frmAdmin"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Administrator"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents UsernameLabel As System.Windows.Forms.Label
+    Friend WithEvents UsernameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PasswordLabel As System.Windows.Forms.Label
+    Friend WithEvents PasswordTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents MethodLabel As System.Windows.Forms.Label
+    Friend WithEvents MethodComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents OK As System.Windows.Forms.Button
+    Friend WithEvents Cancel As System.Windows.Forms.Button
+End Class
