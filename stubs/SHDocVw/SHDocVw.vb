@@ -1,7 +1,8 @@
 ' Stand-in for Internet Explorer's WebBrowser ActiveX control (AxSHDocVw.AxWebBrowser and the
 ' SHDocVw interop enums) that WebWnd hosts. It is no renderer: it fetches the page over HTTP(S),
 ' raises the control's events in their order on the UI thread, keeps a back/forward history and
-' shows the page's text. Print writes the page text to standard error in place of a printer.
+' shows the page's text with a list of its links below it (a link with target _blank raises
+' NewWindow3). Print writes the page text to standard error in place of a printer.
 
 Public Enum OLECMDID
     OLECMDID_PRINT = 6
@@ -91,12 +92,16 @@ Namespace Global.AxSHDocVw
         Public ReadOnly Property Document As HTMLDocument
 
         Private oView As New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Vertical, .Dock = DockStyle.Fill}
+        Private oLinks As New ListBox With {.Dock = DockStyle.Bottom, .Height = 80}
+        Private oPopUps As New List(Of Boolean)
         Private oHistory As New List(Of String)
         Private nAt As Integer = -1
         Private oClient As WebClient
 
         Public Sub New()
             Controls.Add(oView)
+            Controls.Add(oLinks)
+            AddHandler oLinks.MouseClick, Sub(s, m) FollowLink(oLinks.IndexFromPoint(m.Location))
             _Document = New HTMLDocument With {.body = New HTMLBody With {.oView = oView}}
         End Sub
 
@@ -174,6 +179,14 @@ Namespace Global.AxSHDocVw
             oThis.DownloadStringAsync(New Uri(sURL))
         End Sub
 
+        ''' <summary>A click on a listed link goes there, asking NewWindow3 first for a pop-up.</summary>
+        Private Sub FollowLink(ByVal nLink As Integer)
+            If nLink < 0 Then Return
+            Dim e As New DWebBrowserEvents2_NewWindow3Event With {.bstrUrl = oLinks.Items(nLink)}
+            If oPopUps(nLink) Then RaiseEvent NewWindow3(Me, e)
+            If Not e.cancel Then Navigate2(e.bstrUrl)
+        End Sub
+
         Private Sub Loaded(ByVal sURL As String, ByVal nEntry As Integer, ByVal sPage As String)
             If nEntry = oHistory.Count Then oHistory.Add(sURL)
             oHistory(nEntry) = sURL
@@ -185,6 +198,12 @@ Namespace Global.AxSHDocVw
             sPage = Regex.Replace(sPage, "</?(br|p|div|h\d|li|tr)\b[^>]*>", vbCrLf, RegexOptions.IgnoreCase)
             Document.body.innertext = System.Net.WebUtility.HtmlDecode(Regex.Replace(sPage, "<[^>]*>", "")).Trim
             oView.Text = Document.body.innertext
+            oLinks.Items.Clear()
+            oPopUps.Clear()
+            For Each oLink As Match In Regex.Matches(sPage, "<a\b[^>]*?href\s*=\s*[""']?([^""'\s>]+)[^>]*>", RegexOptions.IgnoreCase)
+                oLinks.Items.Add(New Uri(New Uri(sURL), System.Net.WebUtility.HtmlDecode(oLink.Groups(1).Value)).AbsoluteUri)
+                oPopUps.Add(Regex.IsMatch(oLink.Value, "target\s*=\s*[""']?_blank", RegexOptions.IgnoreCase))
+            Next
             RaiseEvent NavigateComplete2(Me, New DWebBrowserEvents2_NavigateComplete2Event)
             RaiseEvent SetSecureLockIcon(Me, New DWebBrowserEvents2_SetSecureLockIconEvent With {.secureLockIcon = If(sURL.ToLower.StartsWith("https:"), 6, 0)})
             RaiseEvent DocumentComplete(Me, New DWebBrowserEvents2_DocumentCompleteEvent)
