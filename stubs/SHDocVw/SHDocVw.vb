@@ -1,7 +1,7 @@
 ' Stand-in for Internet Explorer's WebBrowser ActiveX control (AxSHDocVw.AxWebBrowser and the
 ' SHDocVw interop enums) that WebWnd hosts. It is no renderer: it fetches the page over HTTP(S),
 ' raises the control's events in their order on the UI thread, keeps a back/forward history and
-' shows the page's text with a list of its links below it (a link with target _blank raises
+' shows the page's text under a list of its links (a link with target _blank raises
 ' NewWindow3). Print writes the page text to standard error in place of a printer.
 
 Public Enum OLECMDID
@@ -92,7 +92,7 @@ Namespace Global.AxSHDocVw
         Public ReadOnly Property Document As HTMLDocument
 
         Private oView As New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Vertical, .Dock = DockStyle.Fill}
-        Private oLinks As New ListBox With {.Dock = DockStyle.Bottom, .Height = 80}
+        Private oLinks As New ListBox With {.Dock = DockStyle.Top, .Height = 80}
         Private oPopUps As New List(Of Boolean)
         Private oHistory As New List(Of String)
         Private nAt As Integer = -1
