@@ -1,7 +1,8 @@
 ' Stand-in for Internet Explorer's WebBrowser ActiveX control (AxSHDocVw.AxWebBrowser and the
 ' SHDocVw interop enums) that WebWnd hosts. It is no renderer: it fetches the page over HTTP(S),
 ' raises the control's events in their order on the UI thread, keeps a back/forward history and
-' shows the page's text. Print writes the page text to standard error in place of a printer.
+' shows the page's text under a list of its links (a link with target _blank raises
+' NewWindow3). Print writes the page text to standard error in place of a printer.
 
 Public Enum OLECMDID
     OLECMDID_PRINT = 6
@@ -90,14 +91,23 @@ Namespace Global.AxSHDocVw
         Public ReadOnly Property LocationURL As String = ""
         Public ReadOnly Property Document As HTMLDocument
 
-        Private oView As New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill}
+        Private oView As New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Vertical, .Dock = DockStyle.Fill}
+        Private oLinks As New ListBox With {.Dock = DockStyle.Top, .Height = 80}
+        Private oPopUps As New List(Of Boolean)
         Private oHistory As New List(Of String)
         Private nAt As Integer = -1
         Private oClient As WebClient
 
         Public Sub New()
             Controls.Add(oView)
+            Controls.Add(oLinks)
+            AddHandler oLinks.MouseClick, Sub(s, m) FollowLink(oLinks.IndexFromPoint(m.Location))
             _Document = New HTMLDocument With {.body = New HTMLBody With {.oView = oView}}
+        End Sub
+
+        ''' <summary>Mono sizes a multiline TextBox back to one line when its handle is made or its font changes.</summary>
+        Protected Overrides Sub OnCreateControl()
+            PerformLayout()
         End Sub
 
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
@@ -133,7 +143,7 @@ Namespace Global.AxSHDocVw
 
         Public Sub ExecWB(ByVal cmdID As SHDocVw.OLECMDID, ByVal cmdexecopt As SHDocVw.OLECMDEXECOPT, Optional ByVal pvaIn As Object = Nothing, Optional ByVal pvaOut As Object = Nothing)
             If cmdID = SHDocVw.OLECMDID.OLECMDID_PRINT Then Console.Error.WriteLine(Document.body.innertext)
-            If cmdID = SHDocVw.OLECMDID.OLECMDID_OPTICAL_ZOOM Then oView.Font = New Font(Font.FontFamily, Font.Size * pvaIn / 100)
+            If cmdID = SHDocVw.OLECMDID.OLECMDID_OPTICAL_ZOOM Then oView.Font = New Font(Font.FontFamily, Font.Size * pvaIn / 100) : PerformLayout()
         End Sub
 
         ''' <summary>Navigates to sURL, which becomes history entry nEntry once it has loaded.</summary>
@@ -169,6 +179,14 @@ Namespace Global.AxSHDocVw
             oThis.DownloadStringAsync(New Uri(sURL))
         End Sub
 
+        ''' <summary>A click on a listed link goes there, asking NewWindow3 first for a pop-up.</summary>
+        Private Sub FollowLink(ByVal nLink As Integer)
+            If nLink < 0 Then Return
+            Dim e As New DWebBrowserEvents2_NewWindow3Event With {.bstrUrl = oLinks.Items(nLink)}
+            If oPopUps(nLink) Then RaiseEvent NewWindow3(Me, e)
+            If Not e.cancel Then Navigate2(e.bstrUrl)
+        End Sub
+
         Private Sub Loaded(ByVal sURL As String, ByVal nEntry As Integer, ByVal sPage As String)
             If nEntry = oHistory.Count Then oHistory.Add(sURL)
             oHistory(nEntry) = sURL
@@ -177,9 +195,15 @@ Namespace Global.AxSHDocVw
             _LocationURL = sURL
             Document.Title = System.Net.WebUtility.HtmlDecode(Regex.Match(sPage, "<title[^>]*>(.*?)</title>", RegexOptions.IgnoreCase Or RegexOptions.Singleline).Groups(1).Value).Trim
             sPage = Regex.Replace(sPage, "<(head|script|style)\b.*?</\1>", "", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
-            sPage = Regex.Replace(sPage, "<(br|p|div|h\d|li|tr)\b[^>]*>", vbCrLf, RegexOptions.IgnoreCase)
+            sPage = Regex.Replace(sPage, "</?(br|p|div|h\d|li|tr)\b[^>]*>", vbCrLf, RegexOptions.IgnoreCase)
             Document.body.innertext = System.Net.WebUtility.HtmlDecode(Regex.Replace(sPage, "<[^>]*>", "")).Trim
             oView.Text = Document.body.innertext
+            oLinks.Items.Clear()
+            oPopUps.Clear()
+            For Each oLink As Match In Regex.Matches(sPage, "<a\b[^>]*?href\s*=\s*[""']?([^""'\s>]+)[^>]*>", RegexOptions.IgnoreCase)
+                oLinks.Items.Add(New Uri(New Uri(sURL), System.Net.WebUtility.HtmlDecode(oLink.Groups(1).Value)).AbsoluteUri)
+                oPopUps.Add(Regex.IsMatch(oLink.Value, "target\s*=\s*[""']?_blank", RegexOptions.IgnoreCase))
+            Next
             RaiseEvent NavigateComplete2(Me, New DWebBrowserEvents2_NavigateComplete2Event)
             RaiseEvent SetSecureLockIcon(Me, New DWebBrowserEvents2_SetSecureLockIconEvent With {.secureLockIcon = If(sURL.ToLower.StartsWith("https:"), 6, 0)})
             RaiseEvent DocumentComplete(Me, New DWebBrowserEvents2_DocumentCompleteEvent)
