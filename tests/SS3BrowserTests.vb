@@ -34,6 +34,7 @@ Public Class SS3BrowserTests
     <OneTimeTearDown>
     Public Sub StopServing()
         oServer.Close()
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\Selvalor\SimpleSurf3", False)
     End Sub
 
     ''' <summary>A config3.xml with every element LoadDefaults reads, changed by sSet ("Element=value" each).</summary>
@@ -149,6 +150,7 @@ Public Class SS3BrowserTests
         WaitFor(Function() Caption() = "newtab")
         Assert.That(modGlobal.Tabs.Count, [Is].EqualTo(2))
         Assert.That(modGlobal.nCurTab, [Is].EqualTo(2))
+        Assert.That(Caption(1), [Is].EqualTo("home"))
         modGlobal.FocusTab(1)
         Assert.That(f.NavCombo.Text, [Is].EqualTo(sBase & "home"))
         modGlobal.CloseTab(1)

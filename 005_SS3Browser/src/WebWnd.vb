@@ -320,12 +320,8 @@ Public Class WebWnd
 
     End Sub
 
-    ''' <summary>
-    ''' Load sets TabNumber back to 1, so a tab number assigned before Load runs is lost.
-    ''' </summary>
     Private Sub WebWnd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        mvnTabNumber = 1
         mvnSecureIcon = 0
         mvbFocus = False
         mvbForward = False

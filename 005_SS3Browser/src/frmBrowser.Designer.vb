@@ -103,30 +103,35 @@ Partial Class frmBrowser
         '
         Me.btnBACK.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnBACK.Name = "btnBACK"
+        Me.btnBACK.Size = New System.Drawing.Size(60, 50)
         Me.btnBACK.Text = "Back"
         '
         'btnFORWARD
         '
         Me.btnFORWARD.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnFORWARD.Name = "btnFORWARD"
+        Me.btnFORWARD.Size = New System.Drawing.Size(60, 50)
         Me.btnFORWARD.Text = "Forward"
         '
         'btnSTOP
         '
         Me.btnSTOP.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnSTOP.Name = "btnSTOP"
+        Me.btnSTOP.Size = New System.Drawing.Size(60, 50)
         Me.btnSTOP.Text = "Stop"
         '
         'btnREFRESH
         '
         Me.btnREFRESH.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnREFRESH.Name = "btnREFRESH"
+        Me.btnREFRESH.Size = New System.Drawing.Size(60, 50)
         Me.btnREFRESH.Text = "Refresh"
         '
         'btnHOME
         '
         Me.btnHOME.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnHOME.Name = "btnHOME"
+        Me.btnHOME.Size = New System.Drawing.Size(60, 50)
         Me.btnHOME.Text = "Home"
         '
         'tsSEP02
@@ -137,6 +142,7 @@ Partial Class frmBrowser
         '
         Me.btnPrint.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnPrint.Name = "btnPrint"
+        Me.btnPrint.Size = New System.Drawing.Size(60, 50)
         Me.btnPrint.Text = "Print"
         '
         'tsSEP01
@@ -147,6 +153,7 @@ Partial Class frmBrowser
         '
         Me.btnSEARCH.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnSEARCH.Name = "btnSEARCH"
+        Me.btnSEARCH.Size = New System.Drawing.Size(60, 50)
         Me.btnSEARCH.Text = "Search"
         '
         'btnSearch2
@@ -154,6 +161,7 @@ Partial Class frmBrowser
         Me.btnSearch2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ddSearch1, Me.ddSearch2, Me.ddSearch3, Me.ddSearch4})
         Me.btnSearch2.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnSearch2.Name = "btnSearch2"
+        Me.btnSearch2.Size = New System.Drawing.Size(72, 50)
         Me.btnSearch2.Text = "Search+"
         '
         'ddSearch1
@@ -180,12 +188,14 @@ Partial Class frmBrowser
         '
         Me.btnNEWS.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnNEWS.Name = "btnNEWS"
+        Me.btnNEWS.Size = New System.Drawing.Size(60, 50)
         Me.btnNEWS.Text = "News"
         '
         'btnMail
         '
         Me.btnMail.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnMail.Name = "btnMail"
+        Me.btnMail.Size = New System.Drawing.Size(60, 50)
         Me.btnMail.Text = "Mail"
         '
         'btnMail2
@@ -193,6 +203,7 @@ Partial Class frmBrowser
         Me.btnMail2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ddMail1, Me.ddMail2, Me.ddMail3, Me.ddMail4})
         Me.btnMail2.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnMail2.Name = "btnMail2"
+        Me.btnMail2.Size = New System.Drawing.Size(72, 50)
         Me.btnMail2.Text = "Mail+"
         '
         'ddMail1
@@ -219,18 +230,21 @@ Partial Class frmBrowser
         '
         Me.btnCustom1.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnCustom1.Name = "btnCustom1"
+        Me.btnCustom1.Size = New System.Drawing.Size(60, 50)
         Me.btnCustom1.Text = "Custom1"
         '
         'btnCustom2
         '
         Me.btnCustom2.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnCustom2.Name = "btnCustom2"
+        Me.btnCustom2.Size = New System.Drawing.Size(60, 50)
         Me.btnCustom2.Text = "Custom2"
         '
         'btnCustom3
         '
         Me.btnCustom3.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnCustom3.Name = "btnCustom3"
+        Me.btnCustom3.Size = New System.Drawing.Size(60, 50)
         Me.btnCustom3.Text = "Custom3"
         '
         'ToolStripSeparator1
@@ -241,6 +255,7 @@ Partial Class frmBrowser
         '
         Me.btnNewTab.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnNewTab.Name = "btnNewTab"
+        Me.btnNewTab.Size = New System.Drawing.Size(60, 50)
         Me.btnNewTab.Text = "New Tab"
         '
         'ToolStripSeparator3
@@ -251,12 +266,14 @@ Partial Class frmBrowser
         '
         Me.btnScrollDown.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnScrollDown.Name = "btnScrollDown"
+        Me.btnScrollDown.Size = New System.Drawing.Size(60, 50)
         Me.btnScrollDown.Text = "Down"
         '
         'btnScrollUp
         '
         Me.btnScrollUp.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnScrollUp.Name = "btnScrollUp"
+        Me.btnScrollUp.Size = New System.Drawing.Size(60, 50)
         Me.btnScrollUp.Text = "Up"
         '
         'ToolStripSeparator4
@@ -267,18 +284,21 @@ Partial Class frmBrowser
         '
         Me.btnZoomOUT.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnZoomOUT.Name = "btnZoomOUT"
+        Me.btnZoomOUT.Size = New System.Drawing.Size(60, 50)
         Me.btnZoomOUT.Text = "Zoom Out"
         '
         'btnZoomIN
         '
         Me.btnZoomIN.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnZoomIN.Name = "btnZoomIN"
+        Me.btnZoomIN.Size = New System.Drawing.Size(60, 50)
         Me.btnZoomIN.Text = "Zoom In"
         '
         'btnZoomRST
         '
         Me.btnZoomRST.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnZoomRST.Name = "btnZoomRST"
+        Me.btnZoomRST.Size = New System.Drawing.Size(60, 50)
         Me.btnZoomRST.Text = "Normal"
         '
         'ToolStripSeparator2
@@ -289,6 +309,7 @@ Partial Class frmBrowser
         '
         Me.btnLOGOFF.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnLOGOFF.Name = "btnLOGOFF"
+        Me.btnLOGOFF.Size = New System.Drawing.Size(60, 50)
         Me.btnLOGOFF.Text = "Log Off"
         '
         'AddressBar
