@@ -177,6 +177,51 @@ Public Class SS3BrowserTests
     End Sub
 
     <Test>
+    Public Sub MailLinkSendsThroughTheMailServer()
+        WriteConfig()
+        modGlobal.LoadDefaults()
+        Dim sGot As New Text.StringBuilder
+        Dim oSmtp As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 25)
+        oSmtp.Start()
+        oSmtp.BeginAcceptTcpClient(Sub(ar As IAsyncResult)
+                                       Using c As Net.Sockets.TcpClient = oSmtp.EndAcceptTcpClient(ar), r As New IO.StreamReader(c.GetStream()), w As New IO.StreamWriter(c.GetStream()) With {.AutoFlush = True, .NewLine = vbCrLf}
+                                           w.WriteLine("220 test")
+                                           Dim sLine As String = r.ReadLine(), bData As Boolean = False
+                                           While sLine IsNot Nothing AndAlso Not sLine.StartsWith("QUIT")
+                                               SyncLock sGot
+                                                   sGot.AppendLine(sLine)
+                                               End SyncLock
+                                               If sLine.StartsWith("DATA") Then
+                                                   bData = True
+                                                   w.WriteLine("354 go")
+                                               ElseIf Not bData Or sLine = "." Then
+                                                   bData = False
+                                                   w.WriteLine("250 ok")
+                                               End If
+                                               sLine = r.ReadLine()
+                                           End While
+                                           w.WriteLine("221 bye")
+                                       End Using
+                                   End Sub, Nothing)
+        ' Fills in and sends the form the link opens, as a visitor would.
+        Dim oTimer As New Timer With {.Interval = 100}
+        AddHandler oTimer.Tick, Sub()
+                                    Dim m As frmMail = Application.OpenForms.OfType(Of frmMail).FirstOrDefault()
+                                    If m Is Nothing Then Return
+                                    oTimer.Stop()
+                                    Assert.That(m.TextBox2.ReadOnly And m.TextBox3.ReadOnly, [Is].True)
+                                    m.TextBox1.Text = "visitor@kiosk.example"
+                                    m.TextBox4.Text = "When do you open?"
+                                    m.btnSend.PerformClick()
+                                    m.Close()
+                                End Sub
+        oTimer.Start()
+        modMail.SendThisMail("mailto:desk@lib.example?subject=Opening%20hours")
+        oSmtp.Stop()
+        Assert.That(sGot.ToString(), Does.Contain("RCPT TO:<desk@lib.example>").And.Contain("Subject: Opening hours").And.Contain("When do you open?"))
+    End Sub
+
+    <Test>
     Public Sub ListsFilterTheirLinesAndMatchWholeAddresses()
         Dim sWork As String = IO.Path.Combine(IO.Path.GetTempPath(), "ss3browser-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(sWork)
