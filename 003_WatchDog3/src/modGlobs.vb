@@ -72,7 +72,7 @@ Module modGlobs
     ''' </summary>
     Public Function fActivityLog(ByVal sMsg As String) As Boolean
         Try
-            My.Computer.FileSystem.WriteAllText(fGetDataPath("Activity.log"), Now.ToString & " " & sMsg & vbCrLf, True)
+            IO.File.AppendAllText(fGetDataPath("Activity.log"), Now.ToString & " " & sMsg & vbCrLf)
             Return True
         Catch ex As Exception
             Return False
