@@ -108,6 +108,8 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' Mono raises Load again whenever ShowInTaskbar rebuilds the window: the start runs once.
+        If aTimer IsNot Nothing Then Exit Sub
         HideToTray()
         Dim bLoadSettings As Boolean = loadXMLSettings()
 
