@@ -1,6 +1,5 @@
 Imports NUnit.Framework
 Imports WatchDog3
-Imports System.Reflection
 
 ''' <summary>Drives Form1 as the program does; the watched program is a command that touches a marker file.</summary>
 <TestFixture>
@@ -19,6 +18,7 @@ Public Class WatchDog3Tests
 
     <TearDown>
     Public Sub TearDown()
+        IO.File.Delete(sMarker)
         If f Is Nothing Then Return
         ' Hidden first, so the X events of its leaving window reach it while it is alive.
         f.Hide()
@@ -47,12 +47,12 @@ Public Class WatchDog3Tests
         Return oForm
     End Function
 
-    Private Function Fire(ByVal sName As String, ParamArray oArgs() As Object) As Object
-        Return GetType(Form1).GetMethod(sName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, oArgs)
-    End Function
+    Private Sub Fire(ByVal sName As String, ParamArray oArgs() As Object)
+        GetType(Form1).GetMethod(sName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, oArgs)
+    End Sub
 
     Private Function TimerOn() As Boolean
-        Return CType(GetType(Form1).GetField("aTimer", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Timers.Timer).Enabled
+        Return CType(GetType(Form1).GetField("aTimer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Timers.Timer).Enabled
     End Function
 
     Private Sub WaitFor(ByVal sFile As String)
