@@ -1,0 +1,85 @@
+Imports NUnit.Framework
+
+<TestFixture>
+Public Class PowerManagerTests
+    Private ReadOnly sXml As String = PowerManager.modGlobs.fGetApplicationDataPath("PowerManager") & "CDpmSV\PM.xml"
+    Private ReadOnly sDays As String() = {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Sunday"}
+
+    ''' <summary>A week as saveXMLSettings writes it: every day allowed, start 09:00, shutdown 17:00, type "s".</summary>
+    Private Function Week() As String
+        Dim s As String = "<CDpmSV><Hamachi></Hamachi>"
+        For Each d As String In sDays
+            s &= "<" & d & "A>17:00</" & d & "A><" & d & "B>s</" & d & "B><" & d & "C>1</" & d & "C><" & d & "S>09:00</" & d & "S>"
+        Next
+        Return s & "</CDpmSV>"
+    End Function
+
+    ''' <summary>Clicks Apply and Reboot and answers its question with r.</summary>
+    Private Sub Apply(ByVal f As PowerManager.Form1, ByVal r As DialogResult)
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               Application.OpenForms(Application.OpenForms.Count - 1).DialogResult = r
+                           End Sub
+        t.Start()
+        f.Button2.PerformClick()
+    End Sub
+
+    <Test>
+    Public Sub OpenShowsTheWeekEditRedrawsAndApplyWritesIt()
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(sXml))
+        IO.File.WriteAllText(sXml, Week().Replace("<TuesdayB>s<", "<TuesdayB>r<").Replace("<WednesdayC>1<", "<WednesdayC>0<"))
+        Using f As New PowerManager.Form1
+            f.Show()
+            Assert.That(f.SUT.Text, [Is].EqualTo("09:00"))
+            Assert.That(f.MTB1.Text, [Is].EqualTo("17:00"))
+            Assert.That({f.CheckBox2.Checked, f.CheckBox3.Checked, f.CheckBox8.Checked, f.CheckBox9.Checked}, [Is].EqualTo({True, False, False, True}))
+            Dim h As Double = f.Panel1.Width / 24
+            Assert.That({f.Panel8.Visible, f.Panel8.Left, f.Panel8.Right}, [Is].EqualTo({True, CInt(9 * h), CInt(17 * h)}))
+            Assert.That({f.Panel9.Visible, f.Panel2.BackColor}, [Is].EqualTo({False, Color.LimeGreen}))
+            Assert.That({f.Panel10.Visible, f.Panel3.BackColor}, [Is].EqualTo({False, Color.Red}))
+            f.MTB1.Text = "21:00"
+            Assert.That(f.Panel8.Right, [Is].EqualTo(CInt(21 * h)))
+            f.MTB1.Text = "2"
+            f.CheckBox9.Checked = False
+            f.CheckBox3.Checked = True
+            Assert.That({f.Panel9.Visible, f.Panel10.Visible, f.Panel2.BackColor}, [Is].EqualTo({True, True, Color.Red}))
+            Dim sBefore As String = IO.File.ReadAllText(sXml)
+            Apply(f, DialogResult.No)
+            Assert.That(IO.File.ReadAllText(sXml), [Is].EqualTo(sBefore))
+            Apply(f, DialogResult.Yes)
+        End Using
+        Assert.That(PowerManager.modGlobs.GetSettings(sXml), [Is].True)
+        Dim m As PowerManager.modGlobs.DaySettings = PowerManager.modGlobs.MyWatchDog.Monday
+        Assert.That({m.sShutDownTime, m.sStartUpTime}, [Is].EqualTo({"21:00", "09:00"}))
+        Assert.That(PowerManager.modGlobs.MyWatchDog.Tuesday.sShutDownType, [Is].EqualTo("s"))
+        Assert.That(PowerManager.modGlobs.MyWatchDog.Wednesday.nAllowRun, [Is].EqualTo(1))
+    End Sub
+
+    <Test>
+    Public Sub TimesAndTypesConvert()
+        Assert.That(PowerManager.modGlobs.StringToTime("07:30"), [Is].EqualTo(7.5))
+        Assert.That({PowerManager.modGlobs.StringToTime("7:30"), PowerManager.modGlobs.StringToTime("ab:cd")}, [Is].EqualTo({24, 24}))
+        Assert.That({PowerManager.modGlobs.CReset("r"), PowerManager.modGlobs.CReset("R"), PowerManager.modGlobs.CReset("s")}, [Is].EqualTo({True, False, False}))
+        Assert.That({PowerManager.modGlobs.CBoolToString(True), PowerManager.modGlobs.CBoolToString(False)}, [Is].EqualTo({"r", "s"}))
+    End Sub
+
+    <Test>
+    Public Sub MakeTodayTakesTodaysDay()
+        With PowerManager.modGlobs.MyWatchDog
+            .Monday.sShutDownTime = "Monday" : .Tuesday.sShutDownTime = "Tuesday" : .Wednesday.sShutDownTime = "Wednesday"
+            .Thursday.sShutDownTime = "Thursday" : .Friday.sShutDownTime = "Friday" : .Saturday.sShutDownTime = "Saturday" : .Sunday.sShutDownTime = "Sunday"
+        End With
+        Assert.That(PowerManager.modGlobs.MakeToday().sShutDownTime, [Is].EqualTo(Now.DayOfWeek.ToString()))
+    End Sub
+
+    <Test>
+    Public Sub GetSettingsFailsOnAMissingElementOrAWordForAllowRun()
+        Dim sFile As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(sFile, Week().Replace("<SundayS>09:00</SundayS>", ""))
+        Assert.That(PowerManager.modGlobs.GetSettings(sFile), [Is].False)
+        IO.File.WriteAllText(sFile, Week().Replace("<MondayC>1<", "<MondayC>yes<"))
+        Assert.That(PowerManager.modGlobs.GetSettings(sFile), [Is].False)
+        IO.File.Delete(sFile)
+    End Sub
+End Class
