@@ -34,6 +34,7 @@ Public Class SS3BrowserTests
     <OneTimeTearDown>
     Public Sub StopServing()
         oServer.Close()
+        Global.SS3Browser.My.MyProject.Forms.frmBrowser = Nothing
         Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\Selvalor\SimpleSurf3", False)
     End Sub
 
