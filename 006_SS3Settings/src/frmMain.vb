@@ -83,6 +83,8 @@ Public Class frmMain
 
         'put current configuration into form
         wRes = PopulateForm()
+        ' Mono's AutoSize shrinks the window a little at each layout; keep the designed size.
+        Me.MinimumSize = Me.Size
 
     End Sub
 
