@@ -83,8 +83,10 @@ Public Class frmMain
 
         'put current configuration into form
         wRes = PopulateForm()
-        ' Mono's AutoSize shrinks the window a little at each layout; keep the designed size.
+        ' Mono's AutoSize shrinks the window a little at each layout, and Mono paints a transparent
+        ' tool strip black: keep the designed size and the form's colour.
         Me.MinimumSize = Me.Size
+        ToolStrip1.BackColor = Me.BackColor
 
     End Sub
 
