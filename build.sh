@@ -4,6 +4,8 @@ set -eu
 cd "$(dirname "$0")"
 dotnet build tests/Tests.vbproj -nologo -v q
 export MONO_IOMAP=all
+# The forms' Microsoft Sans Serif drawn as Liberation Sans, at the size they were designed for.
+export FONTCONFIG_FILE="$PWD/fonts.conf"
 runner=$(ls ~/.nuget/packages/nunit.consolerunner/3.22.0/tools/nunit3-console.exe)
 if [ -z "${DISPLAY:-}" ]; then x=xvfb-run\ -a; else x=; fi
 rm -f TestResult.xml

@@ -4,5 +4,7 @@ set -eu
 cd "$(dirname "$0")"
 exe=$(ls -d "$PWD"/*/src/bin/Debug/net48/"$1".exe); shift
 export MONO_IOMAP=all
+# The forms' Microsoft Sans Serif drawn as Liberation Sans, at the size they were designed for.
+export FONTCONFIG_FILE="$PWD/fonts.conf"
 if [ -z "${DISPLAY:-}" ]; then exec xvfb-run -a mono "$exe" "$@"; fi
 exec mono "$exe" "$@"

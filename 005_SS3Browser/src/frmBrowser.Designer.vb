@@ -91,6 +91,7 @@ Partial Class frmBrowser
         'ToolStrip1
         '
         Me.ToolStrip1.AutoSize = False
+        Me.ToolStrip1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStrip1.ImageScalingSize = New System.Drawing.Size(32, 32)
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnBACK, Me.btnFORWARD, Me.btnSTOP, Me.btnREFRESH, Me.btnHOME, Me.tsSEP02, Me.btnPrint, Me.tsSEP01, Me.btnSEARCH, Me.btnSearch2, Me.btnNEWS, Me.btnMail, Me.btnMail2, Me.btnCustom1, Me.btnCustom2, Me.btnCustom3, Me.ToolStripSeparator1, Me.btnNewTab, Me.ToolStripSeparator3, Me.btnScrollDown, Me.btnScrollUp, Me.ToolStripSeparator4, Me.btnZoomOUT, Me.btnZoomIN, Me.btnZoomRST, Me.ToolStripSeparator2, Me.btnLOGOFF})

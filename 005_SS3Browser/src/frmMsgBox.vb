@@ -14,6 +14,9 @@ Public Class frmMsgBox
     End Sub
 
     Private Sub frmMsgBox_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' Mono sizes a form without a control box as if it had no caption bar, which then takes
+        ' the bottom of the form: keep the designed client size.
+        Me.ClientSize = New Size(418, 133)
         ' System.Timers.Timer raises Elapsed on a thread-pool thread, so closing goes through
         ' BeginInvoke.
         msgTimer = New System.Timers.Timer(Integer.MaxValue)

@@ -83,10 +83,11 @@ Public Class frmMain
 
         'put current configuration into form
         wRes = PopulateForm()
-        ' Mono's AutoSize shrinks the window a little at each layout, and Mono paints a transparent
-        ' tool strip black: keep the designed size and the form's colour.
-        Me.MinimumSize = Me.Size
+        ' Mono's AutoSize shrinks the window at each layout, and Mono paints a transparent tool
+        ' strip black in an 11-point font: keep the designed size, the form's colour and font.
+        Me.AutoSize = False
         ToolStrip1.BackColor = Me.BackColor
+        ToolStrip1.Font = Me.Font
 
     End Sub
 

@@ -2,6 +2,9 @@ Public Class frmVerifying
 
     Private Sub frmVerifying_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        ' Mono sizes a form without a control box as if it had no caption bar, which then takes
+        ' the bottom of the form: keep the designed client size.
+        Me.ClientSize = New Size(448, 371)
     End Sub
 
     ''' <summary>
