@@ -96,7 +96,10 @@ Public Class SS3BrowserTests
     Public Sub StartFollowsTheConfigAndOpensTheHomePage()
         WriteConfig("News=False", "DAstZoom=False")
         WriteLists("", "", "")
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\Selvalor\WatchDog3", "AppState", "restarting")
         Dim f As frmBrowser = StartBrowser("home")
+        ' The start hands the watch back to WatchDog3.
+        Assert.That(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\Selvalor\WatchDog3", "AppState", ""), [Is].EqualTo("running"))
         Assert.That(Caption(), [Is].EqualTo("home"))
         Assert.That(f.NavCombo.Text, [Is].EqualTo(sBase & "home"))
         Assert.That(f.btnNEWS.Visible, [Is].False)
@@ -134,12 +137,17 @@ Public Class SS3BrowserTests
     <Test>
     Public Sub RestrictedPagesAreStopped()
         WriteConfig()
-        WriteLists(sBase & "*", sBase & "bad", ".pdf")
+        WriteLists(sBase & "*" & vbCrLf & "mailto:*", sBase & "bad", ".pdf")
         StartBrowser("home")
         For Each s As String In {"http://localhost/", sBase & "bad", sBase & "file.pdf"}
             modGlobal.GoToURL(s)
             Assert.That(Caption(), [Is].EqualTo("home"), s)
         Next
+        ' A mailto: link on the page passes the lists, but with MailLinks False it is refused.
+        Dim nLogged As Integer = LogText("web" & Format(Now, "yyyy-MM-dd") & ".log").Length
+        CType(modGlobal.Webs(modGlobal.nCurTab), WebWnd).AxWebBrowser1.Navigate2("mailto:desk@lib.example")
+        Assert.That(Caption(), [Is].EqualTo("home"))
+        Assert.That(LogText("web" & Format(Now, "yyyy-MM-dd") & ".log").Substring(nLogged), Does.Not.Contain("mailto:"))
     End Sub
 
     <Test>

@@ -383,6 +383,7 @@ Public Class WebWnd
                 Exit Sub
             End If
             ShowMessage("e-mail is not allowed on this system.", MsgType.mtMailError, "Unable to send e-mail")
+            Exit Sub
         End If
 
         ' Successful addresses are logged with status 0; NavigateError logs failures with their

@@ -6,6 +6,9 @@ Public Class frmBrowser
     Private MyVoice As VoiceSynth
 
     Private Sub frmBrowser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Each start hands the watch back to WatchDog3, which stops watching after a restart,
+        ' service or shutdown state.
+        SetAppStateFlag("running")
         LoadDefaults()
         ' The assistant panel's left edge is where every web window stops.
         DisAstPanel.Visible = bDAssistant
