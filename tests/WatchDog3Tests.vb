@@ -121,6 +121,32 @@ Public Class WatchDog3Tests
     End Sub
 
     <Test>
+    Public Sub WatchTickEndsAWindowThatStopsAnsweringAndRelaunches()
+        f = Start("touch " & sMarker)
+        WaitFor(sMarker)
+        IO.File.Delete(sMarker)
+        Using oSurf As Process = Process.Start("xmessage", "-title ""Simple Surf"" hung")
+            Dim oFind As Reflection.MethodInfo = GetType(Form1).GetMethod("FindWindow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+            Dim n As Integer = 0
+            While oFind.Invoke(Nothing, {"", "Simple Surf"}) = IntPtr.Zero AndAlso n < 50
+                Threading.Thread.Sleep(100)
+                n += 1
+            End While
+            Process.Start("kill", "-STOP " & oSurf.Id).WaitForExit()
+            ' Three probes without an answer end the program.
+            For i As Integer = 1 To 3
+                Fire("OnTimedEventA", Nothing, Nothing)
+            Next
+            Dim bEnded As Boolean = oSurf.WaitForExit(5000)
+            If Not bEnded Then oSurf.Kill()
+            Assert.That(bEnded, [Is].True)
+        End Using
+        WaitFor(sMarker)
+        Assert.That(IO.File.Exists(sMarker), [Is].True)
+        Assert.That(IO.File.ReadAllText(sLog), Does.Contain("Monitored application message time out. Restarting..."))
+    End Sub
+
+    <Test>
     Public Sub LogInShowsTheSettingsOnlyForTheStoredCredentials()
         f = Start("touch " & sMarker, "keeper", "Kennel12345678")
         LogIn("keeper", "wrong")

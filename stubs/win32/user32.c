@@ -1,10 +1,13 @@
 /* Stand-in for the Windows user32.dll calls the suite declares (FindWindow, SendMessageTimeoutA,
    GetWindowThreadProcessId, ExitWindowsEx), built as libuser32.so for Mono on X11.
    Windows are X11 top-level windows found by their title (WM_NAME); a window's owner comes from
-   the X-Resource extension. ExitWindowsEx cannot log off, power off or reboot this machine: it
-   writes one line to standard error saying what it was asked for and returns success. */
+   the X-Resource extension. SendMessageTimeoutA's message is answered when that owner can run: a
+   stopped process (state T in /proc) cannot answer, and the call returns 0, at once with
+   SMTO_ABORTIFHUNG, else after the timeout. ExitWindowsEx cannot log off, power off or reboot this
+   machine: it writes one line to standard error saying what it was asked for and returns success. */
 #include <stdio.h>
 #include <string.h>
+#include <unistd.h>
 #include <X11/Xlib.h>
 #include <X11/extensions/XRes.h>
 
@@ -57,16 +60,39 @@ long FindWindow(const char *class_name, const char *window_name)
     return (long)w;
 }
 
-/* The window answers as long as it still exists. */
+int GetWindowThreadProcessId(int hwnd, long *pid);
+
+/* The state letter follows the command name in parentheses in /proc/<pid>/stat. */
+static int stopped(long pid)
+{
+    char path[64], line[512], *name_end;
+    int is_stopped = 0;
+    FILE *f;
+    snprintf(path, sizeof path, "/proc/%ld/stat", pid);
+    if (!(f = fopen(path, "r"))) return 0;
+    if (fgets(line, sizeof line, f) && (name_end = strrchr(line, ')'))) is_stopped = name_end[2] == 'T';
+    fclose(f);
+    return is_stopped;
+}
+
+/* The window's owner answers while it can run; flags 2 is SMTO_ABORTIFHUNG, timeout is in ms. */
 long SendMessageTimeoutA(long hwnd, int msg, int wparam, int lparam, int flags, int timeout, int result)
 {
     XWindowAttributes attributes;
     Display *d = open_display();
-    int exists;
+    long pid = 0;
+    int exists, waited = 0;
     if (!d) return 0;
     exists = XGetWindowAttributes(d, (Window)hwnd, &attributes);
     XCloseDisplay(d);
-    return exists ? 1 : 0;
+    if (!exists) return 0;
+    GetWindowThreadProcessId((int)hwnd, &pid);
+    while (stopped(pid)) {
+        if ((flags & 2) || waited >= timeout) return 0;
+        usleep(10000);
+        waited += 10;
+    }
+    return 1;
 }
 
 int GetWindowThreadProcessId(int hwnd, long *pid)
