@@ -115,11 +115,16 @@ Public Class SS3SettingsTests
         Page(Of ucAdmin).TextBox2.Text = "letmein"
         AddExtension("exe")
         AddWebsite(sBase & "*")
+        ' "Do not verify URLs" starts ticked: no page is requested.
+        Answer("OK")
+        Main.tsbSaveSettings.PerformClick()
+        Assert.That(oAsked, [Is].Empty)
+        Assert.That(Config(), Does.Contain("<NewsPage>" & sBase & "news</NewsPage>").And.Contains("<lblHome>Start</lblHome>").And.Not.Contains("boss"))
+        Main.CheckBox1.Checked = False
         Answer("OK")
         Main.tsbSaveSettings.PerformClick()
         Assert.That(oAnswers, [Is].Empty)
         Assert.That(oAsked, Does.Contain("/news").And.Contains("/page"))
-        Assert.That(Config(), Does.Contain("<NewsPage>" & sBase & "news</NewsPage>").And.Contains("<lblHome>Start</lblHome>").And.Not.Contains("boss"))
         ReadMyReg()
         LoadDefaults()
         Assert.That(MyConfig.sUsername & " " & MyConfig.sPassword, [Is].EqualTo("boss letmein"))
@@ -132,6 +137,7 @@ Public Class SS3SettingsTests
     <Test>
     Public Sub SaveWithAFailedTestOrARefusedWarningWritesNothing()
         ShowOnLoopback()
+        Main.CheckBox1.Checked = False
         Dim sBefore As String = Config()
         Page(Of ucBasicWebSettings).TextBox1.Text = "http://localhost:1/"
         Page(Of ucLogsAndFiles).TextBox2.Text = sWork & "/nolog"

@@ -38,7 +38,7 @@ Module modVerfiy
             Return r2
         End If
 
-        If My.Computer.Network.IsAvailable = True Then
+        If bVerify AndAlso My.Computer.Network.IsAvailable = True Then
             Try
                 ' Any failure here, including an HTTP error status thrown by GetResponse, lands in
                 ' the Catch and is reported as a failed test.
