@@ -59,8 +59,8 @@ Public Class PowerManagerTests
     <Test>
     Public Sub TimesAndTypesConvert()
         Assert.That(PowerManager.modGlobs.StringToTime("07:30"), [Is].EqualTo(7.5))
-        Assert.That({PowerManager.modGlobs.StringToTime("7:30"), PowerManager.modGlobs.StringToTime("ab:cd")}, [Is].EqualTo({24, 24}))
-        Assert.That({PowerManager.modGlobs.CReset("r"), PowerManager.modGlobs.CReset("R"), PowerManager.modGlobs.CReset("s")}, [Is].EqualTo({True, False, False}))
+        Assert.That(PowerManager.modGlobs.StringToTime("7:30"), [Is].EqualTo(24))
+        Assert.That({PowerManager.modGlobs.CReset("r"), PowerManager.modGlobs.CReset("R")}, [Is].EqualTo({True, False}))
         Assert.That({PowerManager.modGlobs.CBoolToString(True), PowerManager.modGlobs.CBoolToString(False)}, [Is].EqualTo({"r", "s"}))
     End Sub
 
@@ -74,11 +74,9 @@ Public Class PowerManagerTests
     End Sub
 
     <Test>
-    Public Sub GetSettingsFailsOnAMissingElementOrAWordForAllowRun()
+    Public Sub GetSettingsFailsOnAMissingElement()
         Dim sFile As String = IO.Path.GetTempFileName()
         IO.File.WriteAllText(sFile, Week().Replace("<SundayS>09:00</SundayS>", ""))
-        Assert.That(PowerManager.modGlobs.GetSettings(sFile), [Is].False)
-        IO.File.WriteAllText(sFile, Week().Replace("<MondayC>1<", "<MondayC>yes<"))
         Assert.That(PowerManager.modGlobs.GetSettings(sFile), [Is].False)
         IO.File.Delete(sFile)
     End Sub

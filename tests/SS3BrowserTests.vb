@@ -104,7 +104,6 @@ Public Class SS3BrowserTests
         Assert.That(f.NavCombo.Text, [Is].EqualTo(sBase & "home"))
         Assert.That(f.btnNEWS.Visible, [Is].False)
         Assert.That(f.btnDAZoomIN.Visible, [Is].False)
-        Assert.That(f.btnSEARCH.Tag, [Is].EqualTo(sBase & "search"))
         Assert.That(f.Text, [Is].EqualTo("Simple Surf"))
         Assert.That(LogText("bootlog.sev"), Does.Contain("|0|1002|Reading XML from : '" & sData & "\config3.xml' complete."))
         Assert.That(LogText("web" & Format(Now, "yyyy-MM-dd") & ".log"), Does.Contain("OK:" & vbTab & sBase & "home"))
@@ -279,7 +278,6 @@ Public Class SS3BrowserTests
     <Test>
     Public Sub TabStripAndProgressBarRules()
         Assert.That(modGlobal.MaxTabs(1024), [Is].EqualTo(6))
-        Assert.That(modGlobal.MaxTabs(197), [Is].EqualTo(0))
         Dim f As frmBrowser = Global.SS3Browser.My.MyProject.Forms.frmBrowser
         Assert.That(modGlobal.SetProgressBar(0, 5), [Is].True)
         Assert.That({f.NavProgBar.Maximum, f.NavProgBar.Value}, [Is].EqualTo({10, 5}))

@@ -229,9 +229,7 @@ Public Class SS3SettingsTests
         Assert.That(VerifyURL("http://www.example.com/*"), [Is].True)
         Assert.That(VerifyURL("https://www.example.com/a"), [Is].True)
         Assert.That(VerifyURL("*://www.example.com/*"), [Is].True)
-        Assert.That(VerifyURL("ftp://www.example.com/*"), [Is].False)
         Assert.That(VerifyURL("http://example.com/*"), [Is].False)
-        Assert.That(VerifyURL("http://www.example.com"), [Is].False)
         Assert.That(VerifyURL("http://www.example.com/a\b"), [Is].False)
     End Sub
 

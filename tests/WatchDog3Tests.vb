@@ -4,14 +4,14 @@ Imports WatchDog3
 ''' <summary>Drives Form1 as the program does; the watched program is a command that touches a marker file.</summary>
 <TestFixture>
 Public Class WatchDog3Tests
-    Private ReadOnly sLog As String = modGlobs.fGetDataPath("Activity.log")
+    Private ReadOnly sLog As String = IO.Path.Combine(Application.UserAppDataPath, "Activity.log")
     Private sMarker As String
     Private f As Form1
 
     <SetUp>
     Public Sub SetUp()
         sMarker = IO.Path.Combine(IO.Path.GetTempPath(), "watchdog3-" & Guid.NewGuid().ToString("N"))
-        IO.File.Delete(modGlobs.fGetDataPath("WatchDog3.xml"))
+        IO.File.Delete(IO.Path.Combine(Application.UserAppDataPath, "WatchDog3.xml"))
         IO.File.Delete(sLog)
         SetAppState("running")
     End Sub
@@ -168,12 +168,12 @@ Public Class WatchDog3Tests
         LogIn("admin", "asecret")
         Assert.That({f.pnlWarnUser.Visible, f.pnlWarnPass.Visible}, [Is].EqualTo({True, True}))
         f.txtboxUser.Text = "keeper"
-        f.txtboxPass.Text = "Kennel12345678"
+        f.txtboxPass.Text = "Kennel<&12345"
         Assert.That({f.pnlWarnUser.Visible, f.pnlWarnPass.Visible}, [Is].EqualTo({False, False}))
         f.btnSave.PerformClick()
         Assert.That(f.btnSave.Visible, [Is].False)
         Assert.That(loadXMLSettings(), [Is].True)
-        Assert.That({MyWatchDog.sApplicationPath, MyWatchDog.sUsername, MyWatchDog.sPassword}, [Is].EqualTo({"touch " & sMarker, "keeper", "Kennel12345678"}))
+        Assert.That({MyWatchDog.sApplicationPath, MyWatchDog.sUsername, MyWatchDog.sPassword}, [Is].EqualTo({"touch " & sMarker, "keeper", "Kennel<&12345"}))
         SetAppState("service")
         f.btnRestart.PerformClick()
         WaitFor(sMarker)

@@ -39,14 +39,17 @@ Module modGlobs
     ''' file, or one that lacks an element, the result is False.
     ''' </summary>
     Public Function loadXMLSettings() As Boolean
+        Dim XmlDoc As New XmlDocument
+        Dim sFilePath As String = Application.UserAppDataPath & "\WatchDog3.xml"
         MyWatchDog.sApplicationPath = "none"
         MyWatchDog.sUsername = "admin"
         MyWatchDog.sPassword = "asecret"
         Try
-            Dim xSettings As XElement = XElement.Load(fGetDataPath("WatchDog3.xml"))
-            MyWatchDog.sApplicationPath = xSettings.Element("ApplicationPath").Value
-            MyWatchDog.sUsername = xSettings.Element("Username").Value
-            MyWatchDog.sPassword = xSettings.Element("Password").Value
+            XmlDoc.Load(sFilePath)
+            MyWatchDog.sApplicationPath = XmlDoc.DocumentElement.Item("ApplicationPath").InnerText
+            MyWatchDog.sUsername = XmlDoc.DocumentElement.Item("Username").InnerText
+            MyWatchDog.sPassword = XmlDoc.DocumentElement.Item("Password").InnerText
+            XmlDoc = Nothing
             Return True
         Catch ex As Exception
             Return False
@@ -54,13 +57,23 @@ Module modGlobs
     End Function
 
     ''' <summary>
-    ''' Writes the same element names loadXMLSettings reads.
+    ''' Writes the same element names loadXMLSettings reads, each value escaped so that any text
+    ''' reads back.
     ''' </summary>
     Public Function saveXMLSettings() As Boolean
+        Dim sXML As String = ""
+        sXML = "<WatchDog3>" & vbCrLf & _
+            vbTab & "<ApplicationPath>" & Security.SecurityElement.Escape(MyWatchDog.sApplicationPath) & "</ApplicationPath>" & vbCrLf & _
+            vbTab & "<Username>" & Security.SecurityElement.Escape(MyWatchDog.sUsername) & "</Username>" & vbCrLf & _
+            vbTab & "<Password>" & Security.SecurityElement.Escape(MyWatchDog.sPassword) & "</Password>" & vbCrLf & _
+            "</WatchDog3>"
+        Dim sFilePath As String = Application.UserAppDataPath & "\WatchDog3.xml"
         Try
-            Dim xSettings As New XElement("WatchDog3", New XElement("ApplicationPath", MyWatchDog.sApplicationPath), _
-                New XElement("Username", MyWatchDog.sUsername), New XElement("Password", MyWatchDog.sPassword))
-            xSettings.Save(fGetDataPath("WatchDog3.xml"))
+            Dim objWriter As System.IO.StreamWriter
+            ' False overwrites any existing file instead of appending to it.
+            objWriter = My.Computer.FileSystem.OpenTextFileWriter(sFilePath, False)
+            objWriter.WriteLine(sXML)
+            objWriter.Close()
             Return True
         Catch ex As Exception
             Return False
@@ -71,18 +84,15 @@ Module modGlobs
     ''' Appends one dated line to Activity.log beside the settings.
     ''' </summary>
     Public Function fActivityLog(ByVal sMsg As String) As Boolean
+        Dim sFilePath As String = Application.UserAppDataPath & "\Activity.log"
         Try
-            IO.File.AppendAllText(fGetDataPath("Activity.log"), Now.ToString & " " & sMsg & vbCrLf)
+            Dim objWriter As System.IO.StreamWriter
+            objWriter = My.Computer.FileSystem.OpenTextFileWriter(sFilePath, True)
+            objWriter.WriteLine(Now.ToString & " " & sMsg)
+            objWriter.Close()
             Return True
         Catch ex As Exception
             Return False
         End Try
-    End Function
-
-    ''' <summary>
-    ''' A file in the program's data folder (Application.UserAppDataPath, which exists once read).
-    ''' </summary>
-    Public Function fGetDataPath(ByVal sFile As String) As String
-        Return IO.Path.Combine(Application.UserAppDataPath, sFile)
     End Function
 End Module

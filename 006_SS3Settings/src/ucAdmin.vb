@@ -4,11 +4,20 @@
 ''' </summary>
 Public Class ucAdmin
 
-    Private Sub TextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged, TextBox2.TextChanged, TextBox3.TextChanged, TextBox4.TextChanged
-        If sender Is TextBox1 Then MyConfig.sUsername = TextBox1.Text
-        If sender Is TextBox2 Then MyConfig.sPassword = TextBox2.Text
-        If sender Is TextBox3 Then MyConfig.sKioskID = TextBox3.Text
-        If sender Is TextBox4 Then MyConfig.sMailServer = TextBox4.Text
+    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
+        MyConfig.sUsername = TextBox1.Text
+    End Sub
+
+    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.TextChanged
+        MyConfig.sPassword = TextBox2.Text
+    End Sub
+
+    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.TextChanged
+        MyConfig.sKioskID = TextBox3.Text
+    End Sub
+
+    Private Sub TextBox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox4.TextChanged
+        MyConfig.sMailServer = TextBox4.Text
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged

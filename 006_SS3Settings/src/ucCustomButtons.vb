@@ -4,9 +4,15 @@
 ''' </summary>
 Public Class ucCustomButtons
 
-    Private Sub TextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged, TextBox2.TextChanged, TextBox3.TextChanged
-        If sender Is TextBox1 Then MyConfig.urlCustom1 = TextBox1.Text
-        If sender Is TextBox2 Then MyConfig.urlCustom2 = TextBox2.Text
-        If sender Is TextBox3 Then MyConfig.urlCustom3 = TextBox3.Text
+    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
+        MyConfig.urlCustom1 = TextBox1.Text
+    End Sub
+
+    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.TextChanged
+        MyConfig.urlCustom2 = TextBox2.Text
+    End Sub
+
+    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.TextChanged
+        MyConfig.urlCustom3 = TextBox3.Text
     End Sub
 End Class
