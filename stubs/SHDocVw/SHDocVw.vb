@@ -2,7 +2,8 @@
 ' SHDocVw interop enums) that WebWnd hosts. It is no renderer: it fetches the page over HTTP(S),
 ' raises the control's events in their order on the UI thread, keeps a back/forward history and
 ' shows the page's text under a list of its links (a link with target _blank raises
-' NewWindow3). Print writes the page text to standard error in place of a printer.
+' NewWindow3). The page takes the focus with nothing selected, and Down or Up scrolls it one line.
+' Print writes the page text to standard error in place of a printer.
 
 Public Enum OLECMDID
     OLECMDID_PRINT = 6
@@ -65,10 +66,30 @@ Namespace Global.AxSHDocVw
 
     Public Class HTMLBody
         Public innertext As String = ""
-        Friend oView As TextBox
+        Friend oView As PageView
 
         Public Sub focus()
             oView.Focus()
+        End Sub
+    End Class
+
+    ''' <summary>The page's text. Unlike Mono's TextBox, a RichTextBox selects nothing when it gets the focus.</summary>
+    Friend Class PageView
+        Inherits RichTextBox
+
+        ''' <summary>Down or Up scrolls one line, whatever the caret is doing: the caret goes to the line
+        ''' that is then at the top (for Down from the end, so that the view comes up to it).</summary>
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            If e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up Then
+                Dim nLine As Integer = GetLineFromCharIndex(GetCharIndexFromPosition(New Point(1, 1))) + If(e.KeyCode = Keys.Down, 1, -1)
+                If nLine >= 0 AndAlso GetFirstCharIndexFromLine(nLine) >= 0 Then
+                    If e.KeyCode = Keys.Down Then [Select](TextLength, 0) : ScrollToCaret()
+                    [Select](GetFirstCharIndexFromLine(nLine), 0)
+                    ScrollToCaret()
+                End If
+                e.Handled = True
+            End If
+            MyBase.OnKeyDown(e)
         End Sub
     End Class
 
@@ -91,7 +112,7 @@ Namespace Global.AxSHDocVw
         Public ReadOnly Property LocationURL As String = ""
         Public ReadOnly Property Document As HTMLDocument
 
-        Private oView As New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Vertical, .Dock = DockStyle.Fill}
+        Private oView As New PageView With {.ReadOnly = True, .ScrollBars = RichTextBoxScrollBars.Vertical, .Dock = DockStyle.Fill}
         Private oLinks As New ListBox With {.Dock = DockStyle.Top, .Height = 80}
         Private oPopUps As New List(Of Boolean)
         Private oHistory As New List(Of String)
@@ -105,7 +126,7 @@ Namespace Global.AxSHDocVw
             _Document = New HTMLDocument With {.body = New HTMLBody With {.oView = oView}}
         End Sub
 
-        ''' <summary>Mono sizes a multiline TextBox back to one line when its handle is made or its font changes.</summary>
+        ''' <summary>Mono leaves the page view out of place when its handle is made or its font changes.</summary>
         Protected Overrides Sub OnCreateControl()
             PerformLayout()
         End Sub
