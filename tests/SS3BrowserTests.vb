@@ -7,7 +7,7 @@ Public Class SS3BrowserTests
     Private oServer As Net.HttpListener
     Private sBase As String
 
-    ''' <summary>Serves "<title>path</title>text of path" for every path but /missing (404), on loopback.</summary>
+    ''' <summary>Serves "<title>path</title>text of path" for every path but /missing (404), on loopback; /slow after 3 s.</summary>
     <OneTimeSetUp>
     Public Sub Serve()
         Dim nPort As Integer = New Random().Next(20000, 40000)
@@ -21,6 +21,7 @@ Public Class SS3BrowserTests
                           oServer.BeginGetContext(oAnswer, Nothing)
                           Dim sPath As String = c.Request.Url.AbsolutePath.TrimStart("/"c)
                           If sPath = "missing" Then c.Response.StatusCode = 404
+                          If sPath = "slow" Then Threading.Thread.Sleep(3000)
                           Dim b As Byte() = Text.Encoding.UTF8.GetBytes("<html><title>" & sPath & "</title><body>text of " & sPath & "</body></html>")
                           c.Response.OutputStream.Write(b, 0, b.Length)
                           c.Response.Close()
@@ -175,6 +176,13 @@ Public Class SS3BrowserTests
         WaitFor(Function() Caption() = "home")
         Assert.That(modGlobal.Tabs.Count, [Is].EqualTo(1))
         Assert.That(Caption(), [Is].EqualTo("home"))
+        ' A pop-up's tab, stopped before its first page arrives, has no document and no caption.
+        modGlobal.MakeNewTab(True)
+        modGlobal.FocusTab(2)
+        modGlobal.GoToURL(sBase & "slow")
+        f.btnSTOP.PerformClick()
+        WaitFor(Function() Caption() <> "Loading...")
+        Assert.That(Caption(), [Is].Empty)
     End Sub
 
     <Test>
@@ -190,6 +198,17 @@ Public Class SS3BrowserTests
         modURLControl.ProcessActionCommand("action:shutdown=admin+asecret")
         Assert.That(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\Selvalor\WatchDog3", "AppState", ""), [Is].EqualTo("shutdown"))
         Assert.That(modGlobal.Tabs.Count, [Is].EqualTo(1))
+        ' Before a config is read, the old built-in admin/asecret opens nothing.
+        Dim d As AppDomain = AppDomain.CreateDomain("unread", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        d.DoCallBack(AddressOf ShutDownBeforeAnyConfig)
+        Assert.That(d.GetData("AppState"), [Is].EqualTo("running"))
+        AppDomain.Unload(d)
+    End Sub
+
+    Private Shared Sub ShutDownBeforeAnyConfig()
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\Selvalor\WatchDog3", "AppState", "running")
+        modURLControl.ProcessActionCommand("action:shutdown=admin+asecret")
+        AppDomain.CurrentDomain.SetData("AppState", Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\Selvalor\WatchDog3", "AppState", ""))
     End Sub
 
     <Test>
@@ -242,7 +261,7 @@ Public Class SS3BrowserTests
         Dim sWork As String = IO.Path.Combine(IO.Path.GetTempPath(), "ss3browser-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(sWork)
         IO.File.WriteAllLines(IO.Path.Combine(sWork, "good"), {"http://*.good.example/*", "", "*", "a."})
-        IO.File.WriteAllLines(IO.Path.Combine(sWork, "bad"), {"http://www.good.example/bad"})
+        IO.File.WriteAllLines(IO.Path.Combine(sWork, "bad"), {"http://www.good.example/bad", "http://www.good.example/private/*"})
         IO.File.WriteAllLines(IO.Path.Combine(sWork, "ext"), {"*.PDF", ".exe", "zip"})
         Assert.That(modURLControl.LoadWebsites(IO.Path.Combine(sWork, "good")), [Is].True)
         Assert.That(modURLControl.LoadBlacklist(IO.Path.Combine(sWork, "bad")), [Is].True)
@@ -252,9 +271,10 @@ Public Class SS3BrowserTests
         Assert.That(modURLControl.AllowWebsite("a."), [Is].False)
         Assert.That(modURLControl.AllowWebsite("http://other.example/"), [Is].False)
         Assert.That(modURLControl.AllowWebsite("HTTP://WWW.GOOD.EXAMPLE/BAD"), [Is].False)
+        Assert.That(modURLControl.AllowWebsite("http://www.good.example/private/page"), [Is].False)
         Assert.That(modURLControl.AllowExtension("http://a/file.pdf"), [Is].False)
         Assert.That(modURLControl.AllowExtension("http://a/x.zip"), [Is].False)
-        Assert.That(modURLControl.AllowExtension("http://a/file.pdf?x=1"), [Is].True)
+        Assert.That(modURLControl.AllowExtension("http://a/file.pdf?x=1"), [Is].False)
         ' A missing file empties the list, and an empty list lets everything through.
         Assert.That(modURLControl.LoadWebsites(IO.Path.Combine(sWork, "none")), [Is].False)
         Assert.That(modURLControl.LoadBlacklist(IO.Path.Combine(sWork, "none")), [Is].False)

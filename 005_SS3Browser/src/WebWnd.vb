@@ -488,7 +488,8 @@ Public Class WebWnd
 
         Dim oTab As WebTab
         oTab = Tabs.Item(mvnTabNumber)
-        oTab.TabCaption = AxWebBrowser1.Document.Title.ToString
+        ' A download that was stopped or refused before any page loaded leaves no document.
+        oTab.TabCaption = If(AxWebBrowser1.Document Is Nothing, "", AxWebBrowser1.Document.Title.ToString)
         oTab = Nothing
 
     End Sub

@@ -2,6 +2,7 @@ Public Class frmMsgBox
     Private msgTimer As System.Timers.Timer
 
     Private Sub butOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOK.Click
+        msgTimer.Dispose()
         Me.Close()
     End Sub
 

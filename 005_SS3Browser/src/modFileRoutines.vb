@@ -66,7 +66,7 @@ Module modFileRoutines
         If regkey1 Is Nothing Then
             regkey1 = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
 
-            regkey1.CreateSubKey("Selvalor\SimpleSurf3")
+            regkey1.CreateSubKey("Selvalor\SimpleSurf3").Close()
             regkey1.Close()
             ' Registry key names are not case-sensitive, so this opens the key just created.
             regkey1 = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\SelvaLor\SimpleSurf3", True)

@@ -46,7 +46,11 @@ Module modGlobal
     ''' </summary>
     Public nScrSvrGrc As Integer = Integer.MaxValue
     Public sAUN As String = "admin"
-    Public sAPW As String = "asecret"
+    ''' <summary>
+    ''' No password opens the admin actions until the config's AdminPW is read: this one is new at
+    ''' each start and known to nobody.
+    ''' </summary>
+    Public sAPW As String = Guid.NewGuid.ToString
     Public bFocusNewTab As Boolean = False
     Public nAdminMethod As CloseMode = CloseMode.cmNothing
     Public sDisclaimerURL As String = ""
@@ -372,10 +376,11 @@ Module modGlobal
             Dim lRet As Long = GoToURL(sHome)
         End If
 
-        ' Once all tabs fit again, the scroll position goes back to the first tab for the next
-        ' layout.
+        ' Once all tabs fit again, the scroll position goes back to the first tab and the strip
+        ' is laid out from there.
         If Tabs.Count <= lMaxTabs Then
             lFirstTab = 1
+            SortTabs()
         End If
     End Function
 
@@ -1056,7 +1061,7 @@ Module modGlobal
 
         If myReg Is Nothing Then
             restartReg = Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
-            restartReg.CreateSubKey("Selvalor\WatchDog3")
+            restartReg.CreateSubKey("Selvalor\WatchDog3").Close()
             restartReg.Close()
 
             myReg = Registry.CurrentUser.OpenSubKey("SOFTWARE\SelvaLor\WatchDog3", True)
@@ -1078,7 +1083,7 @@ Module modGlobal
 
         If myReg Is Nothing Then
             restartReg = Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
-            restartReg.CreateSubKey("Selvalor\SimpleSurf3")
+            restartReg.CreateSubKey("Selvalor\SimpleSurf3").Close()
             restartReg.Close()
 
             myReg = Registry.CurrentUser.OpenSubKey("SOFTWARE\SelvaLor\SimpleSurf3", True)
@@ -1095,6 +1100,7 @@ Module modGlobal
         myReg = Registry.CurrentUser.OpenSubKey("SOFTWARE\Selvalor\SimpleSurf3", True)
         sStringRead = myReg.GetValue("LogPath", "default").ToString
         tmpStruct.sLogPath = sStringRead
+        myReg.Close()
 
         Dim tmpCrypto = New clsCrypto
         If tmpStruct.sConfigPath <> "default" Then

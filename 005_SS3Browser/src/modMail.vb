@@ -56,6 +56,7 @@ Module modMail
 
         frm.ShowDialog(frmBrowser)
 
+        frm.Dispose()
         frm = Nothing
 
         SendThisMail = True

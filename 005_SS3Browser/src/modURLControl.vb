@@ -63,9 +63,9 @@ Module modURLControl
 
                 sCompare = "*." & .Item(nCnt).ToString
 
-                ' A Like pattern, so the extension must end the URL: "a/file.pdf" is blocked, but
-                ' "a/file.pdf?x=1" is not.
-                If sURL.ToLower Like sCompare.ToLower Then
+                ' A Like pattern, so the extension must end the URL or come before its query or
+                ' fragment: "a/file.pdf" and "a/file.pdf?x=1" are both blocked.
+                If sURL.ToLower Like sCompare.ToLower Or sURL.ToLower Like sCompare.ToLower & "[?#]*" Then
                     vbAllow = False
                     Exit For
 
@@ -209,7 +209,7 @@ Module modURLControl
 
                     sCompare = .Item(nCnt).ToString
 
-                    If sURL.ToLower = sCompare.ToLower Then
+                    If sURL.ToLower Like sCompare.ToLower Then
 
                         vbAllow = False
                         Exit For
@@ -245,6 +245,7 @@ Module modURLControl
 
                 frm = New frmAdmin
                 frm.ShowDialog(frmBrowser)
+                frm.Dispose()
 
                 Select Case nAdminMethod
                     Case CloseMode.cmNothing

@@ -3,7 +3,8 @@
 ' raises the control's events in their order on the UI thread, keeps a back/forward history and
 ' shows the page's text under a list of its links (a link with target _blank raises
 ' NewWindow3). The page takes the focus with nothing selected, and Down or Up scrolls it one line.
-' Print writes the page text to standard error in place of a printer.
+' Print writes the page text to standard error in place of a printer. Document is Nothing until
+' the first page has loaded.
 
 Public Enum OLECMDID
     OLECMDID_PRINT = 6
@@ -123,7 +124,6 @@ Namespace Global.AxSHDocVw
             Controls.Add(oView)
             Controls.Add(oLinks)
             AddHandler oLinks.MouseClick, Sub(s, m) FollowLink(oLinks.IndexFromPoint(m.Location))
-            _Document = New HTMLDocument With {.body = New HTMLBody With {.oView = oView}}
         End Sub
 
         ''' <summary>Mono leaves the page view out of place when its handle is made or its font changes.</summary>
@@ -184,6 +184,8 @@ Namespace Global.AxSHDocVw
                 Sub(s, p) If oClient Is oThis Then RaiseEvent ProgressChange(Me, New DWebBrowserEvents2_ProgressChangeEvent With {.progress = p.BytesReceived, .progressMax = p.TotalBytesToReceive})
             AddHandler oThis.DownloadStringCompleted,
                 Sub(s, d)
+                    ' A control that has been disposed raises nothing more.
+                    If IsDisposed Then Return
                     If oClient IsNot oThis Then
                         RaiseEvent DownloadComplete(Me, EventArgs.Empty)
                     ElseIf d.Error IsNot Nothing Then
@@ -214,6 +216,7 @@ Namespace Global.AxSHDocVw
             If nEntry > nAt Then oHistory.RemoveRange(nEntry + 1, oHistory.Count - nEntry - 1)
             nAt = nEntry
             _LocationURL = sURL
+            If _Document Is Nothing Then _Document = New HTMLDocument With {.body = New HTMLBody With {.oView = oView}}
             Document.Title = System.Net.WebUtility.HtmlDecode(Regex.Match(sPage, "<title[^>]*>(.*?)</title>", RegexOptions.IgnoreCase Or RegexOptions.Singleline).Groups(1).Value).Trim
             sPage = Regex.Replace(sPage, "<(head|script|style)\b.*?</\1>", "", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
             sPage = Regex.Replace(sPage, "</?(br|p|div|h\d|li|tr)\b[^>]*>", vbCrLf, RegexOptions.IgnoreCase)
