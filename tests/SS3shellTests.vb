@@ -113,7 +113,7 @@ Public Class SS3shellTests
             Module1.MyShell.sCountURL = sBaseURL & "missing"
             Assert.That(Module1.TestForUpdates(), [Is].EqualTo(Module1.UpdateTestResponse.TestError))
             Module1.MyShell.sCountURL = sBaseURL & "words"
-            Assert.Throws(Of InvalidCastException)(Sub() Module1.TestForUpdates())
+            Assert.That(Module1.TestForUpdates(), [Is].EqualTo(Module1.UpdateTestResponse.TestError))
         End Using
     End Sub
 

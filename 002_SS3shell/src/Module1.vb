@@ -104,6 +104,8 @@ Module Module1
             MyShell.sCountURL = ""
             MyShell.sUpdatePath = ""
             MyShell.sCountPath = ""
+            MyShell.sBlackURL = ""
+            MyShell.sBlackPath = ""
             ' -1 marks settings that failed to load; a missing or unreadable update.log gives 0
             ' instead.
             MyShell.lCount = -1
@@ -144,10 +146,10 @@ Module Module1
         If Not My.Computer.Network.IsAvailable Then Return UpdateTestResponse.NoNetwork
         If Not My.Computer.Network.Ping("www.shellhost.example") Then Return UpdateTestResponse.NoNetwork
         sCount = Inet.HTTPGET(MyShell.sCountURL)
-        ' A reply starting with "#" is reported as a test error instead of being parsed.
-        If Left(sCount, 1) = "#" Then Return UpdateTestResponse.TestError
-        ' Non-numeric text throws here. Only a strictly larger remote count is an update, e.g.
-        ' remote 5 over local 4.
+        ' A reply starting with "#", or one that is not a number, is reported as a test error
+        ' instead of being parsed.
+        If Left(sCount, 1) = "#" Or Not IsNumeric(sCount) Then Return UpdateTestResponse.TestError
+        ' Only a strictly larger remote count is an update, e.g. remote 5 over local 4.
         If CLng(sCount) > MyShell.lCount Then
             sLastUpdate = sCount.ToString
             Return UpdateTestResponse.UpdateAvailable
