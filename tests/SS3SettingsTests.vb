@@ -258,6 +258,7 @@ Public Class SS3SettingsTests
         LoadDefaultExtension()
         AddWebsite("http://www.example.com/*")
         Assert.That(AllowExtension("http://www.example.com/SETUP.EXE"), [Is].False)
+        Assert.That(AllowExtension("http://www.example.com/setup.exe?v=2"), [Is].False)
         Assert.That(AllowExtension("http://www.example.com/page.html"), [Is].True)
         Assert.That(AllowWebsite("http://WWW.example.com/a"), [Is].True)
         Assert.That(AllowWebsite("http://www.other.com/a"), [Is].False)

@@ -252,7 +252,8 @@ Module modWebRestrictions
 
     ''' <summary>
     ''' An empty list blocks nothing. Otherwise the URL is blocked if it ends in "." plus a listed
-    ''' extension, case-insensitively: "a.ZIP" matches "*.zip".
+    ''' extension, or has one before its query or fragment, case-insensitively: "a.ZIP" and
+    ''' "a.zip?x=1" match "*.zip".
     ''' </summary>
     Public Function AllowExtension(ByVal sURL As String) As Boolean
         ' Check if the URL ends with any of the rejected file extensions 
@@ -265,7 +266,7 @@ Module modWebRestrictions
         For iLoop = 1 To colExtensions.Count
             sPattern = "*." & colExtensions(iLoop).ToString
 
-            If sURL.ToLower Like sPattern.ToLower Then
+            If sURL.ToLower Like sPattern.ToLower Or sURL.ToLower Like sPattern.ToLower & "[?#]*" Then
                 bReturn = False
                 Exit For
             End If
