@@ -20,6 +20,7 @@ Public Class PFdotNet
     Private Declare Function OpenProcessToken Lib "advapi32" (ByVal ProcessHandle As IntPtr, ByVal DesiredAccess As Integer, ByRef TokenHandle As IntPtr) As Integer
     Private Declare Function LookupPrivilegeValue Lib "advapi32" Alias "LookupPrivilegeValueA" (ByVal lpSystemName As String, ByVal lpName As String, ByRef lpLuid As LUID) As Integer
     Private Declare Function AdjustTokenPrivileges Lib "advapi32" (ByVal TokenHandle As IntPtr, ByVal DisableAllPrivileges As Boolean, ByRef NewState As TOKEN_PRIVILEGES, ByVal BufferLength As Integer, ByRef PreviousState As TOKEN_PRIVILEGES, ByRef ReturnLength As Integer) As Integer
+    Private Declare Function CloseHandle Lib "kernel32" (ByVal hObject As IntPtr) As Integer
     Private Declare Function ExitWindowsEx Lib "user32" (ByVal shutdownType As Integer, ByVal dwReserved As Integer) As Integer
 
     Private Const EWX_LOGOFF As Integer = 0
@@ -53,6 +54,7 @@ Public Class PFdotNet
 
         ' Len gives 16 bytes (4 + 8 + 4), the size of the buffer that receives the previous state.
         Call AdjustTokenPrivileges(hdlTokenHandle, False, tkp, Len(tkpNewButIgnored), tkpNewButIgnored, lBufferNeeded)
+        Call CloseHandle(hdlTokenHandle)
 
     End Sub
 

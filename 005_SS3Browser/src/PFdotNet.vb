@@ -30,6 +30,8 @@ Public Class PFdotNet
 
     Private Declare Function AdjustTokenPrivileges Lib "advapi32" (ByVal TokenHandle As IntPtr, ByVal DisableAllPrivileges As Boolean, ByRef NewState As TOKEN_PRIVILEGES, ByVal BufferLength As Integer, ByRef PreviousState As TOKEN_PRIVILEGES, ByRef ReturnLength As Integer) As Integer
 
+    Private Declare Function CloseHandle Lib "kernel32" (ByVal hObject As IntPtr) As Integer
+
     Private Declare Function ExitWindowsEx Lib "user32" (ByVal shutdownType As Integer, ByVal dwReserved As Integer) As Integer
 
     ''' <summary>
@@ -60,6 +62,7 @@ Public Class PFdotNet
         ' The previous state is written into tkpNewButIgnored; its size is passed as the buffer
         ' length.
         AdjustTokenPrivileges(hdlTokenHandle, False, tkp, Len(tkpNewButIgnored), tkpNewButIgnored, lBufferNeeded)
+        CloseHandle(hdlTokenHandle)
     End Sub
 
     Public Sub RebootPC()
