@@ -14,16 +14,39 @@ Public Class PowerManagerTests
         Return s & "</CDpmSV>"
     End Function
 
-    ''' <summary>Clicks Apply and Reboot and answers its question with r.</summary>
-    Private Sub Apply(ByVal f As PowerManager.Form1, ByVal r As DialogResult)
+    ''' <summary>Clicks Apply and Reboot and answers its question, and any message after it, with r; returns their captions.</summary>
+    Private Function Apply(ByVal f As PowerManager.Form1, ByVal r As DialogResult) As List(Of String)
+        Dim sSeen As New List(Of String)
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
-                               t.Stop()
-                               Application.OpenForms(Application.OpenForms.Count - 1).DialogResult = r
+                               Dim o As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                               If o Is f Then Return
+                               sSeen.Add(o.Text)
+                               o.DialogResult = r
                            End Sub
         t.Start()
         f.Button2.PerformClick()
-    End Sub
+        t.Dispose()
+        Return sSeen
+    End Function
+
+    Private Declare Function dup Lib "libc" (ByVal fd As Integer) As Integer
+    Private Declare Function dup2 Lib "libc" (ByVal fd As Integer, ByVal fd2 As Integer) As Integer
+    Private Declare Function close Lib "libc" (ByVal fd As Integer) As Integer
+
+    ''' <summary>Runs a with standard error (where the ExitWindowsEx stand-in writes) sent to a file; returns what was written.</summary>
+    Private Function StdErr(ByVal a As Action) As String
+        Dim sFile As String = IO.Path.GetTempFileName()
+        Dim nSaved As Integer = dup(2)
+        Using s As New IO.FileStream(sFile, IO.FileMode.Create)
+            dup2(s.SafeFileHandle.DangerousGetHandle().ToInt32(), 2)
+            a()
+            dup2(nSaved, 2)
+            close(nSaved)
+        End Using
+        StdErr = IO.File.ReadAllText(sFile)
+        IO.File.Delete(sFile)
+    End Function
 
     <Test>
     Public Sub OpenShowsTheWeekEditRedrawsAndApplyWritesIt()
@@ -47,13 +70,30 @@ Public Class PowerManagerTests
             Dim sBefore As String = IO.File.ReadAllText(sXml)
             Apply(f, DialogResult.No)
             Assert.That(IO.File.ReadAllText(sXml), [Is].EqualTo(sBefore))
-            Apply(f, DialogResult.Yes)
+            Assert.That(StdErr(Sub() Apply(f, DialogResult.Yes)), Does.Contain("EWX_REBOOT"))
         End Using
         Assert.That(PowerManager.modGlobs.GetSettings(sXml), [Is].True)
         Dim m As PowerManager.modGlobs.DaySettings = PowerManager.modGlobs.MyWatchDog.Monday
         Assert.That({m.sShutDownTime, m.sStartUpTime}, [Is].EqualTo({"21:00", "09:00"}))
         Assert.That(PowerManager.modGlobs.MyWatchDog.Tuesday.sShutDownType, [Is].EqualTo("s"))
         Assert.That(PowerManager.modGlobs.MyWatchDog.Wednesday.nAllowRun, [Is].EqualTo(1))
+    End Sub
+
+    <Test>
+    Public Sub ApplyThatCannotSaveSaysSoAndDoesNotReboot()
+        Dim sDir As String = IO.Path.GetDirectoryName(sXml)
+        Dim bHad As Boolean = IO.Directory.Exists(sDir)
+        If bHad Then IO.Directory.Move(sDir, sDir & "-aside")
+        Try
+            Using f As New PowerManager.Form1
+                f.Show()
+                Dim sSeen As List(Of String) = Nothing
+                Assert.That(StdErr(Sub() sSeen = Apply(f, DialogResult.Yes)), Does.Not.Contain("EWX_REBOOT"))
+                Assert.That(sSeen, [Is].EqualTo({"Confirm Apply and Reboot", "Apply and Reboot"}))
+            End Using
+        Finally
+            If bHad Then IO.Directory.Move(sDir & "-aside", sDir)
+        End Try
     End Sub
 
     <Test>
