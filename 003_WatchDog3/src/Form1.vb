@@ -58,6 +58,11 @@ Public Class Form1
         , ByVal uExitCode As Integer) As Integer
 
     End Function
+    <DllImport("kernel32", EntryPoint:="CloseHandle", SetLastError:=True, CharSet:=CharSet.Auto)> _
+    Private Shared Function CloseHandle( _
+          ByVal hObject As IntPtr) As Integer
+
+    End Function
 
 
     <DllImport("shell32.dll", EntryPoint:="ShellExecuteA", ExactSpelling:=True, SetLastError:=True, CharSet:=CharSet.Ansi)> _
@@ -283,6 +288,7 @@ Public Class Form1
                                 GetWindowThreadProcessId(CInt(hwndthis), myPid)
                                 Dim myHandle As IntPtr = OpenProcess(PROCESS_ALL_ACCESS, False, myPid)
                                 myrv = TerminateProcess(myHandle, WM_CLOSE)
+                                CloseHandle(myHandle)
 
                                 bOK = fActivityLog("Monitored application message time out. Restarting...")
                                 Dim processID As System.IntPtr = Shell(MyWatchDog.sApplicationPath, AppWinStyle.NormalFocus)
