@@ -118,6 +118,12 @@ Public Class WatchDog3Tests
         WaitFor(sMarker)
         Assert.That(IO.File.Exists(sMarker), [Is].True)
         Assert.That(IO.File.ReadAllText(sLog), Does.Contain("Monitored application window not found. Restarting..."))
+        ' A path that no longer runs (the marker is a plain file) logs the failure and stops in the error state.
+        MyWatchDog.sApplicationPath = sMarker
+        Fire("OnTimedEventA", Nothing, Nothing)
+        Application.DoEvents()
+        Assert.That(IO.File.ReadAllText(sLog), Does.Contain("Monitored application could not be restarted: "))
+        Assert.That({f.NotifyIcon1.Text, TimerOn()}, [Is].EqualTo({"Watch Dog 3.1 ERROR", False}))
     End Sub
 
     <Test>

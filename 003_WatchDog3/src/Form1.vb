@@ -308,7 +308,11 @@ Public Class Form1
                         nDeadCounter = 0
                     End If
                 Catch caught As Exception
-
+                    ' A relaunch that fails (the path no longer runs) is logged and, as at start,
+                    ' leaves the error state with the timer stopped.
+                    bOK = fActivityLog("Monitored application could not be restarted: " & caught.Message)
+                    aTimer.Stop()
+                    Me.BeginInvoke(New InvokeDelegate(Sub() TrayState(modGlobs.TrayState.Warning)))
                 End Try
 
             Case Is = AppStatus.Restarting
