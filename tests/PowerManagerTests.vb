@@ -71,29 +71,19 @@ Public Class PowerManagerTests
             Apply(f, DialogResult.No)
             Assert.That(IO.File.ReadAllText(sXml), [Is].EqualTo(sBefore))
             Assert.That(StdErr(Sub() Apply(f, DialogResult.Yes)), Does.Contain("EWX_REBOOT"))
+            ' A save that fails (the folder is gone) says so and does not reboot.
+            Dim sDir As String = IO.Path.GetDirectoryName(sXml), sSeen As List(Of String) = Nothing
+            IO.Directory.Move(sDir, sDir & "-aside")
+            Dim sErr As String = StdErr(Sub() sSeen = Apply(f, DialogResult.Yes))
+            IO.Directory.Move(sDir & "-aside", sDir)
+            Assert.That(sErr, Does.Not.Contain("EWX_REBOOT"))
+            Assert.That(sSeen, [Is].EqualTo({"Confirm Apply and Reboot", "Apply and Reboot"}))
         End Using
         Assert.That(PowerManager.modGlobs.GetSettings(sXml), [Is].True)
         Dim m As PowerManager.modGlobs.DaySettings = PowerManager.modGlobs.MyWatchDog.Monday
         Assert.That({m.sShutDownTime, m.sStartUpTime}, [Is].EqualTo({"21:00", "09:00"}))
         Assert.That(PowerManager.modGlobs.MyWatchDog.Tuesday.sShutDownType, [Is].EqualTo("s"))
         Assert.That(PowerManager.modGlobs.MyWatchDog.Wednesday.nAllowRun, [Is].EqualTo(1))
-    End Sub
-
-    <Test>
-    Public Sub ApplyThatCannotSaveSaysSoAndDoesNotReboot()
-        Dim sDir As String = IO.Path.GetDirectoryName(sXml)
-        Dim bHad As Boolean = IO.Directory.Exists(sDir)
-        If bHad Then IO.Directory.Move(sDir, sDir & "-aside")
-        Try
-            Using f As New PowerManager.Form1
-                f.Show()
-                Dim sSeen As List(Of String) = Nothing
-                Assert.That(StdErr(Sub() sSeen = Apply(f, DialogResult.Yes)), Does.Not.Contain("EWX_REBOOT"))
-                Assert.That(sSeen, [Is].EqualTo({"Confirm Apply and Reboot", "Apply and Reboot"}))
-            End Using
-        Finally
-            If bHad Then IO.Directory.Move(sDir & "-aside", sDir)
-        End Try
     End Sub
 
     <Test>
