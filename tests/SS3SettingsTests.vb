@@ -207,6 +207,7 @@ Public Class SS3SettingsTests
         MyConfig.btnZoomIN.AutoSize = False
         MyConfig.nAllowedTime = 90
         MyConfig.dnMailPlus3.plusTitle = "Mail three"
+        MyConfig.urlHome = "http://www.example.com/find?q=a&b=<c>"
         Dim oSaved As ConfigStruct = MyConfig
         Assert.That(SaveCurrentConfig(sWork), [Is].EqualTo(1))
         MyConfig = New ConfigStruct
