@@ -180,6 +180,25 @@ Public Class SS3SettingsTests
     End Sub
 
     <Test>
+    Public Sub WithNoSpeechVoicesTheWindowOpensWithoutError()
+        ' espeak-ng's data without its voices, as on a machine that has none.
+        Dim oInfo As Process = Process.Start(New ProcessStartInfo("espeak-ng", "--version") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim sData As String = oInfo.StandardOutput.ReadToEnd().Split({"Data at: "}, StringSplitOptions.None)(1).Trim()
+        IO.Directory.CreateDirectory(sWork & "/espeak-ng-data")
+        For Each s As String In {"phontab", "phonindex", "phondata", "intonations"}
+            IO.File.Copy(sData & "/" & s, sWork & "/espeak-ng-data/" & s)
+        Next
+        Environment.SetEnvironmentVariable("ESPEAK_DATA_PATH", sWork)
+        Dim oErrors As New List(Of Exception)
+        Dim oCatch As Threading.ThreadExceptionEventHandler = Sub(o, a) oErrors.Add(a.Exception)
+        AddHandler Application.ThreadException, oCatch
+        ShowOnLoopback()
+        RemoveHandler Application.ThreadException, oCatch
+        Assert.That(oErrors, [Is].Empty)
+        Assert.That(Page(Of ucAccessibility).lstBxVoices.Items.Count, [Is].EqualTo(0))
+    End Sub
+
+    <Test>
     Public Sub LoadDefaultsNeedsTheRequiredElementsOnlyAndAsksForAMissingFile()
         CreateDefaultConfig(sWork)
         Dim s As String = Config()
@@ -274,6 +293,7 @@ Public Class SS3SettingsTests
         If oServer IsNot Nothing Then oServer.Close()
         oServer = Nothing
         oAsked.Clear()
+        Environment.SetEnvironmentVariable("ESPEAK_DATA_PATH", Nothing)
         If IO.Directory.Exists(sWork) Then IO.Directory.Delete(sWork, True)
         Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\Selvalor\SimpleSurf3", False)
     End Sub

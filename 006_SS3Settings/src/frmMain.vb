@@ -425,11 +425,12 @@ Public Class frmMain
         oGUI.UcAccessibility1.checkShowDAst.Checked = MyConfig.bDAst
         oGUI.UcAccessibility1.checkShowDAstZoom.Checked = MyConfig.bDAstZoom
         oGUI.UcAccessibility1.checkShowDAstRead.Checked = MyConfig.bDAstVoice
-        ' nDAstVoiceIndex must be a valid index into lstBxVoices, and the list must already hold
-        ' its items. The next line reads Items at the same index and fails on -1 or on any value
-        ' past the end.
-        oGUI.UcAccessibility1.lstBxVoices.SelectedIndex = MyConfig.nDAstVoiceIndex
-        oGUI.UcAccessibility1.lblVoice.Text = "Selected Voice : " & oGUI.UcAccessibility1.lstBxVoices.Items(MyConfig.nDAstVoiceIndex)
+        ' nDAstVoiceIndex is a position in lstBxVoices, which already holds the installed voices; it
+        ' is shown only when the list has that position (a machine with no voices has none).
+        If MyConfig.nDAstVoiceIndex < oGUI.UcAccessibility1.lstBxVoices.Items.Count Then
+            oGUI.UcAccessibility1.lstBxVoices.SelectedIndex = MyConfig.nDAstVoiceIndex
+            oGUI.UcAccessibility1.lblVoice.Text = "Selected Voice : " & oGUI.UcAccessibility1.lstBxVoices.Items(MyConfig.nDAstVoiceIndex)
+        End If
 
         'set values for settings in Advanced
         oGUI.UcAccessibility1.checkShowDAstRead.Enabled = MyConfig.bDAst

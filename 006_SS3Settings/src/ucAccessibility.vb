@@ -9,8 +9,8 @@ Public Class ucAccessibility
         For Each voice In speech.GetVoices("", "")
             lstBxVoices.Items.Add(voice.GetDescription(0).ToString())
         Next
-        ' The list must hold at least one voice; with none installed, setting index 0 throws.
-        lstBxVoices.SelectedIndex = 0
+        ' With no voice installed the list stays empty and nothing is selected.
+        If lstBxVoices.Items.Count > 0 Then lstBxVoices.SelectedIndex = 0
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
