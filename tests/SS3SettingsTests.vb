@@ -170,13 +170,25 @@ Public Class SS3SettingsTests
     End Sub
 
     <Test>
-    Public Sub CloseWithUnsavedChangesAsksAndYesSaves()
+    Public Sub CloseWithUnsavedChangesAsksAndYesSavesAsSaveDoes()
         Dim f As frmMain = ShowOnLoopback()
+        Page(Of ucAdmin).TextBox1.Text = "boss"
+        Page(Of ucAdmin).TextBox2.Text = "letmein"
+        AddExtension("exe")
+        f.CheckBox1.Checked = False
+        Page(Of ucBasicWebSettings).TextBox3.Text = "http://localhost:1/"
+        Page(Of ucToolbarButtons).bsHome.ButtonText = "Start"
+        Dim sBefore As String = Config()
+        ' A page that fails its test stops the save, and the window stays open with the edits.
+        Answer("Yes", "OK")
+        f.Close()
+        Assert.That(f.Visible, [Is].True)
+        Assert.That(Config(), [Is].EqualTo(sBefore))
         Page(Of ucBasicWebSettings).TextBox3.Text = sBase & "other"
         Answer("Yes", "OK")
         f.Close()
         Assert.That(oAnswers, [Is].Empty)
-        Assert.That(Config(), Does.Contain("<NewsPage>" & sBase & "other</NewsPage>"))
+        Assert.That(Config(), Does.Contain("<NewsPage>" & sBase & "other</NewsPage>").And.Contains("<lblHome>Start</lblHome>"))
     End Sub
 
     <Test>

@@ -9,9 +9,9 @@ Public Class frmMain
     Dim oAdmin As New ucAdmin()
 
     ''' <summary>
-    ''' Closing always goes ahead because e.Cancel is never set, and answering No drops the unsaved
-    ''' changes. The comparison is against the state recorded at load or at the last successful
-    ''' save.
+    ''' Answering Yes saves as Save Settings does, and closing stops when that save does not go
+    ''' through; answering No drops the unsaved changes. The comparison is against the state
+    ''' recorded at load or at the last successful save.
     ''' </summary>
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'warn user if they made changes the have not saved
@@ -19,13 +19,9 @@ Public Class frmMain
             Dim wResponceMMA As MsgBoxResult = MsgBox("You have made changes to your configuration but not saved them. Closing this application will loose all changes you have made." + ControlChars.CrLf + ControlChars.CrLf + "Do you want to save your changes before you quit?", vbExclamation + vbYesNo, "Simple Surf 3 Settings")
 
             If wResponceMMA = MsgBoxResult.Yes Then 'user clicks the yes option
-                'save both .reg and .xml files
-                Dim wResp As Long
-                ' Saving on close writes the registry first, then the config file to the folder
-                ' that the registry names.
-                wResp = SetMyRegistry()
-                wResp = SaveCurrentConfig(MyRegistry.sConfigPath)
-                MsgBox("Your settings have been saved.", vbInformation, "Simple Surf 3 Settings")
+                tsbSaveSettings_Click(sender, e)
+                ' Save Settings moves the saved copies only when it saved.
+                e.Cancel = MyConfig.Equals(LastSavedConfig) = False Or MyRegistry.Equals(LastSavedReg) = False
             End If
         End If
     End Sub
