@@ -11,11 +11,11 @@ Public Class frmMain
     ''' <summary>
     ''' Answering Yes saves as Save Settings does, and closing stops when that save does not go
     ''' through; answering No drops the unsaved changes. The comparison is against the state
-    ''' recorded at load or at the last successful save.
+    ''' recorded at load or at the last successful save. Load's own exits have nothing to save.
     ''' </summary>
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'warn user if they made changes the have not saved
-        If MyConfig.Equals(LastSavedConfig) = False Or MyRegistry.Equals(LastSavedReg) = False Then
+        If e.CloseReason <> CloseReason.ApplicationExitCall AndAlso (MyConfig.Equals(LastSavedConfig) = False Or MyRegistry.Equals(LastSavedReg) = False) Then
             Dim wResponceMMA As MsgBoxResult = MsgBox("You have made changes to your configuration but not saved them. Closing this application will loose all changes you have made." + ControlChars.CrLf + ControlChars.CrLf + "Do you want to save your changes before you quit?", vbExclamation + vbYesNo, "Simple Surf 3 Settings")
 
             If wResponceMMA = MsgBoxResult.Yes Then 'user clicks the yes option
@@ -62,6 +62,7 @@ Public Class frmMain
                     Dim wRes3 = LoadDefaults()
                 Else
                     Application.Exit()
+                    Exit Sub
                 End If
             Case 1 'nothing to do
             Case 2 'no XML file so create a default config.xml
@@ -69,6 +70,7 @@ Public Class frmMain
                 Dim wRes2 = LoadDefaults() ' load the necessary defautls
             Case 3 'user did not see file not found. It appear now and application has no defaults so exit
                 Application.Exit()
+                Exit Sub
         End Select
 
         'intialize backup copies of configurations
