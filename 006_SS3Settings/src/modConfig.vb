@@ -310,7 +310,7 @@ Module modConfig
             sConfigPath & vbNewLine & _
             vbNewLine & _
             "Do you wish to create a default configuration file?", _
-            MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question + vbDefaultButton1, _
+            MsgBoxStyle.Critical + MsgBoxStyle.YesNo + vbDefaultButton1, _
             "Configuration file missing")
             If MyMsg = MsgBoxResult.Yes Then ' create new config file
                 Return 2
