@@ -125,19 +125,19 @@ Public Class ucUserInterface
             .bsUp.ButtonVisible = MyConfig.btnUp.Visible
             .bsUp.ButtonAutoSize = MyConfig.btnUp.AutoSize
 
-            .bsZoomOut.DefaultImage.Image = My.Resources.ButtonResource.logoff01
+            .bsZoomOut.DefaultImage.Image = My.Resources.ButtonResource.ZoomOUT
             .bsZoomOut.ButtonText = MyConfig.btnZoomOUT.Text
             .bsZoomOut.ButtonImage = MyConfig.btnZoomOUT.Image
             .bsZoomOut.ButtonVisible = MyConfig.btnZoomOUT.Visible
             .bsZoomOut.ButtonAutoSize = MyConfig.btnZoomOUT.AutoSize
 
-            .bsZoomIn.DefaultImage.Image = My.Resources.ButtonResource.logoff01
+            .bsZoomIn.DefaultImage.Image = My.Resources.ButtonResource.ZoomIN
             .bsZoomIn.ButtonText = MyConfig.btnZoomIN.Text
             .bsZoomIn.ButtonImage = MyConfig.btnZoomIN.Image
             .bsZoomIn.ButtonVisible = MyConfig.btnZoomIN.Visible
             .bsZoomIn.ButtonAutoSize = MyConfig.btnZoomIN.AutoSize
 
-            .bsZoomRst.DefaultImage.Image = My.Resources.ButtonResource.logoff01
+            .bsZoomRst.DefaultImage.Image = My.Resources.ButtonResource.ZoomRST
             .bsZoomRst.ButtonText = MyConfig.btnZoomRST.Text
             .bsZoomRst.ButtonImage = MyConfig.btnZoomRST.Image
             .bsZoomRst.ButtonVisible = MyConfig.btnZoomRST.Visible
