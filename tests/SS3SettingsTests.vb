@@ -207,7 +207,13 @@ Public Class SS3SettingsTests
         ShowOnLoopback()
         RemoveHandler Application.ThreadException, oCatch
         Assert.That(oErrors, [Is].Empty)
-        Assert.That(Page(Of ucAccessibility).lstBxVoices.Items.Count, [Is].EqualTo(0))
+        Dim oPage As ucAccessibility = Page(Of ucAccessibility)()
+        Assert.That(oPage.lstBxVoices.Items.Count, [Is].EqualTo(0))
+        ' Set Voice then leaves the voice setting as it was.
+        Main.tsbUserInterface.PerformClick()
+        oPage.checkShowDAst.Checked = True
+        oPage.Button1.PerformClick()
+        Assert.That(MyConfig.nDAstVoiceIndex, [Is].EqualTo(0))
     End Sub
 
     <Test>

@@ -14,11 +14,13 @@ Public Class ucAccessibility
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        If lstBxVoices.SelectedIndex < 0 Then Exit Sub ' no voice installed
         MyVoice.SetVoice(lstBxVoices.SelectedIndex)
         MyVoice.Say(TextBox1.Text)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If lstBxVoices.SelectedIndex < 0 Then Exit Sub ' no voice installed
         ' This stores a list position, not a voice name, so it stays correct only while the
         ' installed voices enumerate in the order listed here.
         MyConfig.nDAstVoiceIndex = lstBxVoices.SelectedIndex
