@@ -170,13 +170,50 @@ Public Class SS3SettingsTests
     End Sub
 
     <Test>
-    Public Sub CloseWithUnsavedChangesAsksAndYesSaves()
+    Public Sub CloseWithUnsavedChangesAsksAndYesSavesAsSaveDoes()
         Dim f As frmMain = ShowOnLoopback()
+        Page(Of ucAdmin).TextBox1.Text = "boss"
+        Page(Of ucAdmin).TextBox2.Text = "letmein"
+        AddExtension("exe")
+        f.CheckBox1.Checked = False
+        Page(Of ucBasicWebSettings).TextBox3.Text = "http://localhost:1/"
+        Page(Of ucToolbarButtons).bsHome.ButtonText = "Start"
+        Dim sBefore As String = Config()
+        ' A page that fails its test stops the save, and the window stays open with the edits.
+        Answer("Yes", "OK")
+        f.Close()
+        Assert.That(f.Visible, [Is].True)
+        Assert.That(Config(), [Is].EqualTo(sBefore))
         Page(Of ucBasicWebSettings).TextBox3.Text = sBase & "other"
         Answer("Yes", "OK")
         f.Close()
         Assert.That(oAnswers, [Is].Empty)
-        Assert.That(Config(), Does.Contain("<NewsPage>" & sBase & "other</NewsPage>"))
+        Assert.That(Config(), Does.Contain("<NewsPage>" & sBase & "other</NewsPage>").And.Contains("<lblHome>Start</lblHome>"))
+    End Sub
+
+    <Test>
+    Public Sub WithNoSpeechVoicesTheWindowOpensWithoutError()
+        ' espeak-ng's data without its voices, as on a machine that has none.
+        Dim oInfo As Process = Process.Start(New ProcessStartInfo("espeak-ng", "--version") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim sData As String = oInfo.StandardOutput.ReadToEnd().Split({"Data at: "}, StringSplitOptions.None)(1).Trim()
+        IO.Directory.CreateDirectory(sWork & "/espeak-ng-data")
+        For Each s As String In {"phontab", "phonindex", "phondata", "intonations"}
+            IO.File.Copy(sData & "/" & s, sWork & "/espeak-ng-data/" & s)
+        Next
+        Environment.SetEnvironmentVariable("ESPEAK_DATA_PATH", sWork)
+        Dim oErrors As New List(Of Exception)
+        Dim oCatch As Threading.ThreadExceptionEventHandler = Sub(o, a) oErrors.Add(a.Exception)
+        AddHandler Application.ThreadException, oCatch
+        ShowOnLoopback()
+        RemoveHandler Application.ThreadException, oCatch
+        Assert.That(oErrors, [Is].Empty)
+        Dim oPage As ucAccessibility = Page(Of ucAccessibility)()
+        Assert.That(oPage.lstBxVoices.Items.Count, [Is].EqualTo(0))
+        ' Set Voice then leaves the voice setting as it was.
+        Main.tsbUserInterface.PerformClick()
+        oPage.checkShowDAst.Checked = True
+        oPage.Button1.PerformClick()
+        Assert.That(MyConfig.nDAstVoiceIndex, [Is].EqualTo(0))
     End Sub
 
     <Test>
@@ -207,6 +244,7 @@ Public Class SS3SettingsTests
         MyConfig.btnZoomIN.AutoSize = False
         MyConfig.nAllowedTime = 90
         MyConfig.dnMailPlus3.plusTitle = "Mail three"
+        MyConfig.urlHome = "http://www.example.com/find?q=a&b=<c>"
         Dim oSaved As ConfigStruct = MyConfig
         Assert.That(SaveCurrentConfig(sWork), [Is].EqualTo(1))
         MyConfig = New ConfigStruct
@@ -274,6 +312,7 @@ Public Class SS3SettingsTests
         If oServer IsNot Nothing Then oServer.Close()
         oServer = Nothing
         oAsked.Clear()
+        Environment.SetEnvironmentVariable("ESPEAK_DATA_PATH", Nothing)
         If IO.Directory.Exists(sWork) Then IO.Directory.Delete(sWork, True)
         Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\Selvalor\SimpleSurf3", False)
     End Sub

@@ -9,23 +9,19 @@ Public Class frmMain
     Dim oAdmin As New ucAdmin()
 
     ''' <summary>
-    ''' Closing always goes ahead because e.Cancel is never set, and answering No drops the unsaved
-    ''' changes. The comparison is against the state recorded at load or at the last successful
-    ''' save.
+    ''' Answering Yes saves as Save Settings does, and closing stops when that save does not go
+    ''' through; answering No drops the unsaved changes. The comparison is against the state
+    ''' recorded at load or at the last successful save. Load's own exits have nothing to save.
     ''' </summary>
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'warn user if they made changes the have not saved
-        If MyConfig.Equals(LastSavedConfig) = False Or MyRegistry.Equals(LastSavedReg) = False Then
+        If e.CloseReason <> CloseReason.ApplicationExitCall AndAlso (MyConfig.Equals(LastSavedConfig) = False Or MyRegistry.Equals(LastSavedReg) = False) Then
             Dim wResponceMMA As MsgBoxResult = MsgBox("You have made changes to your configuration but not saved them. Closing this application will loose all changes you have made." + ControlChars.CrLf + ControlChars.CrLf + "Do you want to save your changes before you quit?", vbExclamation + vbYesNo, "Simple Surf 3 Settings")
 
             If wResponceMMA = MsgBoxResult.Yes Then 'user clicks the yes option
-                'save both .reg and .xml files
-                Dim wResp As Long
-                ' Saving on close writes the registry first, then the config file to the folder
-                ' that the registry names.
-                wResp = SetMyRegistry()
-                wResp = SaveCurrentConfig(MyRegistry.sConfigPath)
-                MsgBox("Your settings have been saved.", vbInformation, "Simple Surf 3 Settings")
+                tsbSaveSettings_Click(sender, e)
+                ' Save Settings moves the saved copies only when it saved.
+                e.Cancel = MyConfig.Equals(LastSavedConfig) = False Or MyRegistry.Equals(LastSavedReg) = False
             End If
         End If
     End Sub
@@ -66,6 +62,7 @@ Public Class frmMain
                     Dim wRes3 = LoadDefaults()
                 Else
                     Application.Exit()
+                    Exit Sub
                 End If
             Case 1 'nothing to do
             Case 2 'no XML file so create a default config.xml
@@ -73,6 +70,7 @@ Public Class frmMain
                 Dim wRes2 = LoadDefaults() ' load the necessary defautls
             Case 3 'user did not see file not found. It appear now and application has no defaults so exit
                 Application.Exit()
+                Exit Sub
         End Select
 
         'intialize backup copies of configurations
@@ -425,11 +423,12 @@ Public Class frmMain
         oGUI.UcAccessibility1.checkShowDAst.Checked = MyConfig.bDAst
         oGUI.UcAccessibility1.checkShowDAstZoom.Checked = MyConfig.bDAstZoom
         oGUI.UcAccessibility1.checkShowDAstRead.Checked = MyConfig.bDAstVoice
-        ' nDAstVoiceIndex must be a valid index into lstBxVoices, and the list must already hold
-        ' its items. The next line reads Items at the same index and fails on -1 or on any value
-        ' past the end.
-        oGUI.UcAccessibility1.lstBxVoices.SelectedIndex = MyConfig.nDAstVoiceIndex
-        oGUI.UcAccessibility1.lblVoice.Text = "Selected Voice : " & oGUI.UcAccessibility1.lstBxVoices.Items(MyConfig.nDAstVoiceIndex)
+        ' nDAstVoiceIndex is a position in lstBxVoices, which already holds the installed voices; it
+        ' is shown only when the list has that position (a machine with no voices has none).
+        If MyConfig.nDAstVoiceIndex < oGUI.UcAccessibility1.lstBxVoices.Items.Count Then
+            oGUI.UcAccessibility1.lstBxVoices.SelectedIndex = MyConfig.nDAstVoiceIndex
+            oGUI.UcAccessibility1.lblVoice.Text = "Selected Voice : " & oGUI.UcAccessibility1.lstBxVoices.Items(MyConfig.nDAstVoiceIndex)
+        End If
 
         'set values for settings in Advanced
         oGUI.UcAccessibility1.checkShowDAstRead.Enabled = MyConfig.bDAst
