@@ -256,7 +256,7 @@ Module modWebRestrictions
     ''' "a.zip?x=1" match "*.zip".
     ''' </summary>
     Public Function AllowExtension(ByVal sURL As String) As Boolean
-        ' Check if the URL ends with any of the rejected file extensions 
+        ' Check if the URL ends with, or has before its query, any of the rejected file extensions 
         If colExtensions.Count = 0 Or mvbExtLoaded = False Then Return True
 
         Dim iLoop As Integer = 0
