@@ -53,8 +53,7 @@ Public Class frmVPN
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Me.OpenFileDialog1.FileName = ""
         Me.OpenFileDialog1.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.ProgramFiles
-        Dim oRes As System.Windows.Forms.DialogResult = Me.OpenFileDialog1.ShowDialog(Me)
-        If oRes = System.Windows.Forms.DialogResult.Cancel Then
+        If Me.OpenFileDialog1.ShowDialog(Me) = System.Windows.Forms.DialogResult.Cancel Then
             Exit Sub
         Else
             ' Picking the same path again changes no text and so marks nothing unsaved.
