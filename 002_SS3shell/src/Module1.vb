@@ -151,7 +151,7 @@ Module Module1
         If Left(sCount, 1) = "#" Or Not IsNumeric(sCount) Then Return UpdateTestResponse.TestError
         ' Only a strictly larger remote count is an update, e.g. remote 5 over local 4.
         If CLng(sCount) > MyShell.lCount Then
-            sLastUpdate = sCount.ToString
+            sLastUpdate = sCount
             Return UpdateTestResponse.UpdateAvailable
         Else
             Return UpdateTestResponse.NoUpdate
