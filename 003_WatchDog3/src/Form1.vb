@@ -529,10 +529,8 @@ Public Class Form1
     End Sub
 
     Private Sub txtboxPass_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtboxPass.TextChanged
-        Dim iPasswordStrength As Integer
-        iPasswordStrength = PasswordStrength(txtboxPass.Text)
         ' PasswordStrength stays between 0 and 100, so this assignment cannot go out of range.
-        ProgressBar1.Value = iPasswordStrength
+        ProgressBar1.Value = PasswordStrength(txtboxPass.Text)
         pnlWarnPass.Visible = (txtboxPass.Text = "asecret")
         btnSave.Visible = True
     End Sub
