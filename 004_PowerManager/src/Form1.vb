@@ -194,37 +194,37 @@ Public Class Form1
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
-        MyWatchDog.Monday.nAllowRun = CBool(CheckBox1.Checked) * -1 ' allowes for true boolean values to be tranlated into: +1 as an integer
+        MyWatchDog.Monday.nAllowRun = CheckBox1.Checked * -1 ' allowes for true boolean values to be tranlated into: +1 as an integer
         PopulateForm()
     End Sub
 
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
-        MyWatchDog.Tuesday.nAllowRun = CBool(CheckBox2.Checked) * -1
+        MyWatchDog.Tuesday.nAllowRun = CheckBox2.Checked * -1
         PopulateForm()
     End Sub
 
     Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
-        MyWatchDog.Wednesday.nAllowRun = CBool(CheckBox3.Checked) * -1
+        MyWatchDog.Wednesday.nAllowRun = CheckBox3.Checked * -1
         PopulateForm()
     End Sub
 
     Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
-        MyWatchDog.Thursday.nAllowRun = CBool(CheckBox4.Checked) * -1
+        MyWatchDog.Thursday.nAllowRun = CheckBox4.Checked * -1
         PopulateForm()
     End Sub
 
     Private Sub CheckBox5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox5.CheckedChanged
-        MyWatchDog.Friday.nAllowRun = CBool(CheckBox5.Checked) * -1
+        MyWatchDog.Friday.nAllowRun = CheckBox5.Checked * -1
         PopulateForm()
     End Sub
 
     Private Sub CheckBox6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox6.CheckedChanged
-        MyWatchDog.Saturday.nAllowRun = CBool(CheckBox6.Checked) * -1
+        MyWatchDog.Saturday.nAllowRun = CheckBox6.Checked * -1
         PopulateForm()
     End Sub
 
     Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.CheckedChanged
-        MyWatchDog.Sunday.nAllowRun = CBool(CheckBox7.Checked) * -1
+        MyWatchDog.Sunday.nAllowRun = CheckBox7.Checked * -1
         PopulateForm()
     End Sub
 
