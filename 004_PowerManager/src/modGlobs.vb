@@ -73,10 +73,9 @@ Module modGlobs
     ''' </summary>
     Public Function GetSettings(ByVal sPath As String) As Boolean
         Dim XmlDoc As New XmlDocument
-        Dim sFilePath As String = sPath
         Try
             ' With no file on disk, the embedded default schedule is loaded in its place.
-            If Not My.Computer.FileSystem.FileExists(sFilePath) Then : XmlDoc.LoadXml(My.Resources.Resource1.PM) : Else : XmlDoc.Load(sFilePath) : End If
+            If Not My.Computer.FileSystem.FileExists(sPath) Then : XmlDoc.LoadXml(My.Resources.Resource1.PM) : Else : XmlDoc.Load(sPath) : End If
             MyWatchDog.Monday.sShutDownTime = XmlDoc.DocumentElement.Item("MondayA").InnerText
             MyWatchDog.Monday.sShutDownType = XmlDoc.DocumentElement.Item("MondayB").InnerText
             ' Implicit text-to-Integer conversion. Non-numeric text throws, so the whole load
