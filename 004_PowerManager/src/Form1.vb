@@ -316,8 +316,7 @@ Public Class Form1
 
         ' Only Yes continues. The settings are saved before the reboot starts, because the reboot
         ' ends this process; a failed save says so and does not reboot.
-        Dim sAns As MsgBoxResult = MsgBox("Are you ready to save your settings and reboot the PC?", vbQuestion + vbYesNo, "Confirm Apply and Reboot")
-        If sAns = MsgBoxResult.No Then Exit Sub
+        If MsgBox("Are you ready to save your settings and reboot the PC?", vbQuestion + vbYesNo, "Confirm Apply and Reboot") = MsgBoxResult.No Then Exit Sub
         sRsp = saveXMLSettings()
         If sRsp = False Then
             MsgBox("Unable to save your settings, so the PC was not rebooted.", vbCritical, "Apply and Reboot")
