@@ -21,12 +21,12 @@ Public Class Form1
     ''' Returns whether GetSettings succeeded. MyDay is only set after a successful read.
     ''' </summary>
     Private Function ReadData() As Boolean
-        Dim sRsp As Boolean
-        sRsp = GetSettings(sPath)
-        If sRsp = True Then
+        Dim bRsp As Boolean
+        bRsp = GetSettings(sPath)
+        If bRsp = True Then
             MyDay = MakeToday()
         End If
-        Return sRsp
+        Return bRsp
     End Function
 
     ''' <summary>
@@ -312,13 +312,13 @@ Public Class Form1
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim sRsp As Boolean
+        Dim bRsp As Boolean
 
         ' Only Yes continues. The settings are saved before the reboot starts, because the reboot
         ' ends this process; a failed save says so and does not reboot.
         If MsgBox("Are you ready to save your settings and reboot the PC?", vbQuestion + vbYesNo, "Confirm Apply and Reboot") = MsgBoxResult.No Then Exit Sub
-        sRsp = saveXMLSettings()
-        If sRsp = False Then
+        bRsp = saveXMLSettings()
+        If bRsp = False Then
             MsgBox("Unable to save your settings, so the PC was not rebooted.", vbCritical, "Apply and Reboot")
             Exit Sub
         End If
