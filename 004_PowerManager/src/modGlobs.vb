@@ -43,8 +43,8 @@ Module modGlobs
     ''' <summary>
     ''' Inverse of CReset: True gives "r" and False gives "s", so the pair round-trips.
     ''' </summary>
-    Public Function CBoolToString(ByVal sBool As Boolean) As String
-        If sBool = True Then
+    Public Function CBoolToString(ByVal bReboot As Boolean) As String
+        If bReboot = True Then
             Return "r"
         End If
         Return "s"
