@@ -1006,7 +1006,7 @@ Module modGlobal
     ''' up by the message type's number as text, so the image list keys must match the MsgType
     ''' values.
     ''' </summary>
-    Function ShowMessage(ByVal sText As String, Optional ByVal mtIcon As MsgType = 1, Optional ByVal sTitle As String = "") As Long
+    Function ShowMessage(ByVal sText As String, Optional ByVal mtIcon As MsgType = MsgType.mtDefault, Optional ByVal sTitle As String = "") As Long
         If bShowMsgs Then
             Dim tmpMsg As frmMsgBox = New frmMsgBox
             tmpMsg.Text = sTitle
