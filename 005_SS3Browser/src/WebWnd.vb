@@ -74,8 +74,8 @@ Public Class WebWnd
     Public Function Navigate(ByVal sURL As String) As Long
 
         Dim bOK As Boolean
-        If sURL.ToString.ToLower Like "action:*" Then
-            bOK = ProcessActionCommand(sURL.ToString)
+        If sURL.ToLower Like "action:*" Then
+            bOK = ProcessActionCommand(sURL)
             Return 0
         End If
 
