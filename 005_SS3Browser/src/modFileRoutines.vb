@@ -127,7 +127,7 @@ Module modFileRoutines
         End If
     End Function
 
-    Public Function fBootLog(ByVal sErrorState As Integer, ByVal sMsg As String, ByVal scStatus As StatusCode) As Boolean
+    Public Function fBootLog(ByVal nErrorState As Integer, ByVal sMsg As String, ByVal scStatus As StatusCode) As Boolean
         Dim sTime As String
         Dim sFileName As String
         Dim fFileHandle As System.IO.StreamWriter
@@ -141,7 +141,7 @@ Module modFileRoutines
                 fFileHandle = My.Computer.FileSystem.OpenTextFileWriter(sMyLogPath & "\" & sFileName, True)
                 ' Five pipe-separated fields, since the time format holds a pipe between date and
                 ' time; for example AdminOK is written as 1021.
-                fFileHandle.WriteLine(sTime & "|" & sErrorState.ToString & "|" & CInt(scStatus).ToString & "|" & sMsg)
+                fFileHandle.WriteLine(sTime & "|" & nErrorState.ToString & "|" & CInt(scStatus).ToString & "|" & sMsg)
                 fFileHandle.Close()
             Catch exlog As Exception
                 fBootLog = False
