@@ -107,7 +107,7 @@ Module modVerfiy
 
     ''' <summary>
     ''' Returns True only when every check passed and the user accepted every security warning,
-    ''' despite the name bErrorsFound. On True the progress form closes; otherwise it stays open
+    ''' which bNoErrors records. On True the progress form closes; otherwise it stays open
     ''' with Button1 enabled.
     ''' </summary>
     Public Function VerifyAll() As Boolean
@@ -122,43 +122,43 @@ Module modVerfiy
         For i As Integer = 1 To 1000
             '***Purposly do nothing so we can see the Progressbar animate, and see the user what we are doing***
         Next
-        Dim bErrorsFound As Boolean = True
+        Dim bNoErrors As Boolean = True
 
         ' And, unlike AndAlso, does not short-circuit, so every page is still tested and listed
         ' after an earlier failure.
-        bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.urlHome, vForm.TB1, vForm.PB1, "Home Page")
-        bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.urlNewTab, vForm.TB1, vForm.PB1, "New Tab")
-        If MyConfig.btnNews.Visible = True Then Inc(vForm.PB1.Maximum) : bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.urlNews, vForm.TB1, vForm.PB1, "News Page")
-        If MyConfig.btnMail.Visible = True Then Inc(vForm.PB1.Maximum) : bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.urlMail, vForm.TB1, vForm.PB1, "Mail Page")
+        bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.urlHome, vForm.TB1, vForm.PB1, "Home Page")
+        bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.urlNewTab, vForm.TB1, vForm.PB1, "New Tab")
+        If MyConfig.btnNews.Visible = True Then Inc(vForm.PB1.Maximum) : bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.urlNews, vForm.TB1, vForm.PB1, "News Page")
+        If MyConfig.btnMail.Visible = True Then Inc(vForm.PB1.Maximum) : bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.urlMail, vForm.TB1, vForm.PB1, "Mail Page")
         If MyConfig.btnMailPlus.Visible = True Then
             vForm.PB1.Maximum += 4
-            If MyConfig.dnMailPlus1.plusURL <> "" Then bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.dnMailPlus1.plusURL, vForm.TB1, vForm.PB1, "Mail Plus 1")
-            If MyConfig.dnMailPlus2.plusURL <> "" Then bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.dnMailPlus2.plusURL, vForm.TB1, vForm.PB1, "Mail Plus 2")
-            If MyConfig.dnMailPlus3.plusURL <> "" Then bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.dnMailPlus3.plusURL, vForm.TB1, vForm.PB1, "Mail Plus 3")
-            If MyConfig.dnMailPlus4.plusURL <> "" Then bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.dnMailPlus4.plusURL, vForm.TB1, vForm.PB1, "Mail Plus 4")
+            If MyConfig.dnMailPlus1.plusURL <> "" Then bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.dnMailPlus1.plusURL, vForm.TB1, vForm.PB1, "Mail Plus 1")
+            If MyConfig.dnMailPlus2.plusURL <> "" Then bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.dnMailPlus2.plusURL, vForm.TB1, vForm.PB1, "Mail Plus 2")
+            If MyConfig.dnMailPlus3.plusURL <> "" Then bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.dnMailPlus3.plusURL, vForm.TB1, vForm.PB1, "Mail Plus 3")
+            If MyConfig.dnMailPlus4.plusURL <> "" Then bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.dnMailPlus4.plusURL, vForm.TB1, vForm.PB1, "Mail Plus 4")
         End If
-        If MyConfig.btnSearch.Visible = True Then bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.urlSearch, vForm.TB1, vForm.PB1, "Search Page")
+        If MyConfig.btnSearch.Visible = True Then bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.urlSearch, vForm.TB1, vForm.PB1, "Search Page")
         If MyConfig.btnSearchPlus.Visible = True Then
             vForm.PB1.Maximum += 4
-            If MyConfig.dnSearchPlus1.plusURL <> "" Then bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.dnSearchPlus1.plusURL, vForm.TB1, vForm.PB1, "Search Plus 1")
-            If MyConfig.dnSearchPlus2.plusURL <> "" Then bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.dnSearchPlus2.plusURL, vForm.TB1, vForm.PB1, "Search Plus 2")
-            If MyConfig.dnSearchPlus3.plusURL <> "" Then bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.dnSearchPlus3.plusURL, vForm.TB1, vForm.PB1, "Search Plus 3")
-            If MyConfig.dnSearchPlus4.plusURL <> "" Then bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.dnSearchPlus4.plusURL, vForm.TB1, vForm.PB1, "Search Plus 4")
+            If MyConfig.dnSearchPlus1.plusURL <> "" Then bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.dnSearchPlus1.plusURL, vForm.TB1, vForm.PB1, "Search Plus 1")
+            If MyConfig.dnSearchPlus2.plusURL <> "" Then bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.dnSearchPlus2.plusURL, vForm.TB1, vForm.PB1, "Search Plus 2")
+            If MyConfig.dnSearchPlus3.plusURL <> "" Then bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.dnSearchPlus3.plusURL, vForm.TB1, vForm.PB1, "Search Plus 3")
+            If MyConfig.dnSearchPlus4.plusURL <> "" Then bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.dnSearchPlus4.plusURL, vForm.TB1, vForm.PB1, "Search Plus 4")
         End If
-        If MyConfig.btnCustom1.Visible = True Then Inc(vForm.PB1.Maximum) : bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.urlCustom1, vForm.TB1, vForm.PB1, "Custom 1")
-        If MyConfig.btnCustom2.Visible = True Then Inc(vForm.PB1.Maximum) : bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.urlCustom2, vForm.TB1, vForm.PB1, "Custom 2")
-        If MyConfig.btnCustom3.Visible = True Then Inc(vForm.PB1.Maximum) : bErrorsFound = bErrorsFound And ShowVerifyResult(MyConfig.urlCustom3, vForm.TB1, vForm.PB1, "Custom 3")
+        If MyConfig.btnCustom1.Visible = True Then Inc(vForm.PB1.Maximum) : bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.urlCustom1, vForm.TB1, vForm.PB1, "Custom 1")
+        If MyConfig.btnCustom2.Visible = True Then Inc(vForm.PB1.Maximum) : bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.urlCustom2, vForm.TB1, vForm.PB1, "Custom 2")
+        If MyConfig.btnCustom3.Visible = True Then Inc(vForm.PB1.Maximum) : bNoErrors = bNoErrors And ShowVerifyResult(MyConfig.urlCustom3, vForm.TB1, vForm.PB1, "Custom 3")
         Inc(vForm.PB1.Value)
 
         If My.Computer.FileSystem.DirectoryExists(MyRegistry.sConfigPath) = False Then
             vForm.TB1.Text &= "FATAL SYSTEM ERROR! Configuration path does not exist:" & vbCrLf & MyRegistry.sConfigPath & vbCrLf
-            bErrorsFound = False
+            bNoErrors = False
         End If
         Inc(vForm.PB1.Value)
 
         If My.Computer.FileSystem.DirectoryExists(MyRegistry.sLogPath) = False Then
             vForm.TB1.Text &= "FATAL SYSTEM ERROR! Log file path does not exist:" & vbCrLf & MyRegistry.sLogPath & vbCrLf
-            bErrorsFound = False
+            bNoErrors = False
         End If
 
         ' Starts as Yes so that skipping a prompt counts as continuing. It is reset to Yes before
@@ -173,7 +173,7 @@ Module modVerfiy
         ' A No ends the chain, so the username and password prompts are not shown after it.
         If DialogResult = MsgBoxResult.No Then
             vForm.TB1.Text &= "User stopped this save due to security warning." & vbCrLf
-            bErrorsFound = False
+            bNoErrors = False
         Else
             Inc(vForm.PB1.Value)
             DialogResult = MsgBoxResult.Yes
@@ -184,7 +184,7 @@ Module modVerfiy
             End If
             If DialogResult = MsgBoxResult.No Then
                 vForm.TB1.Text &= "User stopped this save due to security warning." & vbCrLf
-                bErrorsFound = False
+                bNoErrors = False
             Else
                 Inc(vForm.PB1.Value)
                 DialogResult = MsgBoxResult.Yes
@@ -195,7 +195,7 @@ Module modVerfiy
                 End If
                 If DialogResult = MsgBoxResult.No Then
                     vForm.TB1.Text &= "User stopped this save due to security warning." & vbCrLf
-                    bErrorsFound = False
+                    bNoErrors = False
                 Else
 
                 End If
@@ -235,13 +235,13 @@ Module modVerfiy
         vForm.TB1.SelectionLength = 0
         vForm.PB1.Value = vForm.PB1.Maximum
 
-        If bErrorsFound = True Then
+        If bNoErrors = True Then
             vForm.Close()
         Else
             vForm.Label1.Text = "Unable to save settings due to shown errors above."
             vForm.Button1.Enabled = True
         End If
-        Return bErrorsFound
+        Return bNoErrors
     End Function
 
 
