@@ -168,7 +168,7 @@ Module modVerfiy
         If RFSFilesCount() = 0 Then
             vForm.TB1.Text &= "SECURITY WARNING: No File type restrictions." & vbCrLf
             DialogResult = MsgBox("You do not have any file type restrictions in place, this may put your system at risk from unwanted downloads." & vbCrLf & vbCrLf &
-                                  "Do you want to continue with these settings?", CType((MsgBoxStyle.YesNo Or MsgBoxStyle.Critical), MsgBoxStyle), "Security Warning!")
+                                  "Do you want to continue with these settings?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, "Security Warning!")
         End If
         ' A No ends the chain, so the username and password prompts are not shown after it.
         If DialogResult = MsgBoxResult.No Then
@@ -180,7 +180,7 @@ Module modVerfiy
             If MyConfig.sUsername = "admin" Then
                 vForm.TB1.Text &= "SECURITY WARNING:" & vbCrLf & "Administrator username has not been changed from the default." & vbCrLf
                 DialogResult = MsgBox("The Administrator username has not been changed from the default setting this may allow some users unwanted access your system." & vbCrLf & vbCrLf &
-                                  "Do you want to continue with these settings?", CType((MsgBoxStyle.YesNo Or MsgBoxStyle.Critical), MsgBoxStyle), "Security Warning!")
+                                  "Do you want to continue with these settings?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, "Security Warning!")
             End If
             If DialogResult = MsgBoxResult.No Then
                 vForm.TB1.Text &= "User stopped this save due to security warning." & vbCrLf
@@ -191,7 +191,7 @@ Module modVerfiy
                 If MyConfig.sPassword = "asecret" Then
                     vForm.TB1.Text &= "SECURITY WARNING:" & vbCrLf & "Administrator password has not been changed from the default." & vbCrLf
                     DialogResult = MsgBox("The Administrator password has not been changed from the default setting this may allow some users unwanted access your system." & vbCrLf & vbCrLf &
-                                  "Do you want to continue with these settings?", CType((MsgBoxStyle.YesNo Or MsgBoxStyle.Critical), MsgBoxStyle), "Security Warning!")
+                                  "Do you want to continue with these settings?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, "Security Warning!")
                 End If
                 If DialogResult = MsgBoxResult.No Then
                     vForm.TB1.Text &= "User stopped this save due to security warning." & vbCrLf
