@@ -16,9 +16,9 @@ Public Class frmMain
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'warn user if they made changes the have not saved
         If e.CloseReason <> CloseReason.ApplicationExitCall AndAlso (MyConfig.Equals(LastSavedConfig) = False Or MyRegistry.Equals(LastSavedReg) = False) Then
-            Dim wResponceMMA As MsgBoxResult = MsgBox("You have made changes to your configuration but not saved them. Closing this application will loose all changes you have made." + ControlChars.CrLf + ControlChars.CrLf + "Do you want to save your changes before you quit?", vbExclamation + vbYesNo, "Simple Surf 3 Settings")
+            Dim wResponse As MsgBoxResult = MsgBox("You have made changes to your configuration but not saved them. Closing this application will loose all changes you have made." + ControlChars.CrLf + ControlChars.CrLf + "Do you want to save your changes before you quit?", vbExclamation + vbYesNo, "Simple Surf 3 Settings")
 
-            If wResponceMMA = MsgBoxResult.Yes Then 'user clicks the yes option
+            If wResponse = MsgBoxResult.Yes Then 'user clicks the yes option
                 tsbSaveSettings_Click(sender, e)
                 ' Save Settings moves the saved copies only when it saved.
                 e.Cancel = MyConfig.Equals(LastSavedConfig) = False Or MyRegistry.Equals(LastSavedReg) = False
