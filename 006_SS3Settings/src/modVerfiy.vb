@@ -50,7 +50,7 @@ Module modVerfiy
             Catch ex As Exception
                 ' In VB.NET, Err mirrors the exception just caught, so this holds ex's message
                 ' text.
-                sResponseText = Err.Description.ToString
+                sResponseText = Err.Description
                 bResults = False
             End Try
         Else

@@ -7,7 +7,7 @@ Public Class ucAccessibility
         Dim voice As SpeechLib.ISpeechObjectToken
         ' Empty attribute filters return every installed voice.
         For Each voice In speech.GetVoices("", "")
-            lstBxVoices.Items.Add(voice.GetDescription(0).ToString())
+            lstBxVoices.Items.Add(voice.GetDescription(0))
         Next
         ' With no voice installed the list stays empty and nothing is selected.
         If lstBxVoices.Items.Count > 0 Then lstBxVoices.SelectedIndex = 0
